@@ -1282,7 +1282,7 @@ Module commonApp
         buf = DateAdd(DateInterval.Day, -1, buf)                '月末日付
         ' Returned as yyyymmdd with no separators, the same form the DENPYO_DATE ranges are built
         ' from.
-        toDate = Format(Year(buf), "0000") & Format(Month(buf), "00") & Format(Day(buf), "00")
+        toDate = Format(Year(buf), "0000") & Format(Month(buf), "00") & Format(DateAndTime.Day(buf), "00")
 
         Return toDate
 
@@ -1789,7 +1789,7 @@ Module commonApp
         ' gives "20231231"; "0401" gives "20240331".
         buf = DateAdd(DateInterval.Year, 1, CDate(fromDate))
         buf = DateAdd(DateInterval.Day, -1, buf)            '決算期末日付
-        toDate = Format(Year(buf), "0000") & Format(Month(buf), "00") & Format(Day(buf), "00")
+        toDate = Format(Year(buf), "0000") & Format(Month(buf), "00") & Format(DateAndTime.Day(buf), "00")
 
         Return toDate
 
