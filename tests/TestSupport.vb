@@ -28,7 +28,7 @@ Public Module TestSupport
     End Sub
 
     Private Function Connect() As SqliteConnection
-        Dim cn As New SqliteConnection("Data Source=" & IO.Path.Combine(AppDir, "aoiro6_h.mdb"))
+        Dim cn As New SqliteConnection("Data Source=" & IO.Path.Combine(AppDir, "aoiro6_h.mdb") & ";Journal Mode=WAL")
         cn.Open()
         Return cn
     End Function

@@ -3,9 +3,16 @@
 # 画面が要るので DISPLAY が無ければ xvfb-run で包む。
 set -e
 cd "$(dirname "$0")/.."
-dotnet build aoiro6.sln -nologo -v q
+# ONLY=J700 bash tests/run.sh: そのプログラムのテストだけ（開発中に使う）
+if [ -n "${ONLY:-}" ]; then
+  dotnet build tests/Tests.vbproj -nologo -v q -p:Only="$ONLY" -p:BuildProjectReferences=false
+  out=tests/bin/$ONLY
+else
+  dotnet build aoiro6.sln -nologo -v q
+  out=tests/bin/All
+fi
 work=$(mktemp -d)
-cp -r tests/bin/. "$work/"
+cp -r "$out"/. "$work/"
 cd "$work"
 run() { mono xunit.console.exe Tests.dll -noappdomain -parallel none -noshadow -xml results.xml "$@"; }
 set +e
