@@ -6,6 +6,7 @@ Namespace FarPoint.Win.Spread
 
     Public Delegate Sub LeaveCellEventHandler(ByVal sender As Object, ByVal e As LeaveCellEventArgs)
     Public Delegate Sub ChangeEventHandler(ByVal sender As Object, ByVal e As ChangeEventArgs)
+    Public Delegate Sub CellClickEventHandler(ByVal sender As Object, ByVal e As CellClickEventArgs)
 
     ''' <summary>
     ''' アクティブセルが移る前に起きる。Row/Column が今のセル、NewRow/NewColumn が移り先。
@@ -80,6 +81,23 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
+    ''' <summary>
+    ''' セルをマウスでクリックしたときに起きる。Button は押したボタン。
+    ''' </summary>
+    Public Class CellClickEventArgs
+        Inherits EventArgs
+
+        Public ReadOnly Property Button As MouseButtons
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
+
+        Friend Sub New(ByVal button As MouseButtons, ByVal row As Integer, ByVal column As Integer)
+            Me.Button = button
+            Me.Row = row
+            Me.Column = column
+        End Sub
+    End Class
+
     Public Class SheetViewCollection
         Private ReadOnly objOwner As FpSpread
         Private ReadOnly objList As New List(Of SheetView)
@@ -123,6 +141,7 @@ Namespace FarPoint.Win.Spread
 
         Public Event LeaveCell As LeaveCellEventHandler
         Public Event Change As ChangeEventHandler
+        Public Event CellClick As CellClickEventHandler
 
         Public Sub New()
             'デザイナが BackColor に Color.Transparent を設定するため
@@ -163,8 +182,9 @@ Namespace FarPoint.Win.Spread
         ''' row 行が表示域の中ほどに来るようスクロールする。アクティブセルは動かさない。
         ''' </summary>
         Public Sub ShowRow(ByVal rowViewportIndex As Integer, ByVal row As Integer, ByVal position As VerticalPosition)
-            If row < 0 OrElse row >= objGrid.RowCount Then Exit Sub
-            objGrid.FirstDisplayedScrollingRowIndex = Math.Max(0, row - objGrid.DisplayedRowCount(False) \ 2)
+            If row < 0 OrElse row >= objGrid.RowCount OrElse Not objGrid.IsHandleCreated Then Exit Sub
+            'LeaveCell の中から呼ばれても移動の途中でセルを動かさないよう、あとで行う
+            objGrid.BeginInvoke(New Action(Of Integer)(AddressOf objGrid.fnShowRow), row)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -207,6 +227,7 @@ Namespace FarPoint.Win.Spread
                     objGridColumn.HeaderText = objSheet.fnHeaderText(iCol)
                     objGridColumn.HeaderCell.Style.ForeColor = objSheet.fnHeaderForeColor(iCol)
                     objGridColumn.Width = CInt(objColumn.Width)
+                    objGridColumn.Visible = objColumn.Visible
                     objGridColumn.DefaultCellStyle.Font = objColumn.Font
                     Select Case objColumn.HorizontalAlignment
                         Case CellHorizontalAlignment.Center
@@ -239,7 +260,8 @@ Namespace FarPoint.Win.Spread
             If blnInit OrElse objSheets.Count = 0 Then Exit Sub
             Dim objSheet As SheetView = ActiveSheet
             If objSheet.ActiveRowIndex < 0 OrElse objSheet.ActiveRowIndex >= objGrid.RowCount OrElse
-               objSheet.ActiveColumnIndex < 0 OrElse objSheet.ActiveColumnIndex >= objGrid.ColumnCount Then Exit Sub
+               objSheet.ActiveColumnIndex < 0 OrElse objSheet.ActiveColumnIndex >= objGrid.ColumnCount OrElse
+               Not objGrid.Columns(objSheet.ActiveColumnIndex).Visible Then Exit Sub
             objGrid.blnNoEvent = True
             Try
                 objGrid.CurrentCell = objGrid(objSheet.ActiveColumnIndex, objSheet.ActiveRowIndex)
@@ -268,7 +290,7 @@ Namespace FarPoint.Win.Spread
         End Function
 
         ''' <summary>
-        ''' Tab / Shift+Tab: TabStop が False の列を飛ばして次（前）のセルへ。行の端では次（前）の行へ。
+        ''' Tab / Shift+Tab: TabStop が False の列と隠した列を飛ばして次（前）のセルへ。行の端では次（前）の行へ。
         ''' </summary>
         Friend Function fnTab(ByVal blnBack As Boolean) As Boolean
             If objSheets.Count = 0 OrElse objGrid.CurrentCell Is Nothing Then Return False
@@ -286,7 +308,7 @@ Namespace FarPoint.Win.Spread
                     iRow = iRow - 1
                 End If
                 If iRow < 0 OrElse iRow >= objGrid.RowCount Then Return False
-            Loop Until objSheet.Columns.Get(iCol).TabStop
+            Loop Until objSheet.Columns.Get(iCol).TabStop AndAlso objSheet.Columns.Get(iCol).Visible
             objGrid.fnMoveTo(iCol, iRow)
             Return True
         End Function
@@ -335,6 +357,11 @@ Namespace FarPoint.Win.Spread
             objCell.Value = Nothing
             blnClearing = False
             If ActiveSheet.fnUserEdit(e.RowIndex, e.ColumnIndex, sText) Then blnEdited = True
+        End Sub
+
+        Private Sub objGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles objGrid.CellMouseClick
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
+            RaiseEvent CellClick(Me, New CellClickEventArgs(e.Button, e.RowIndex, e.ColumnIndex))
         End Sub
 
         Private Sub objGrid_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles objGrid.CellEndEdit
@@ -392,6 +419,23 @@ Namespace FarPoint.Win.Spread
             If SetCurrentCellAddressCore(columnIndex, rowIndex, True, True, False) AndAlso Not CurrentCell.Displayed Then
                 FirstDisplayedCell = CurrentCell
             End If
+        End Sub
+
+        ' row 行が中ほどに見えるようスクロールする。Mono のグリッドは FirstDisplayedScrollingRowIndex では
+        ' スクロールしないので、現在のセルを row の上下へ動かして（動かすとスクロールする）から元のセルへ戻す
+        Friend Sub fnShowRow(ByVal row As Integer)
+            If row >= RowCount OrElse ColumnCount = 0 Then Exit Sub
+            Dim objOld As Point = CurrentCellAddress
+            Dim intCol As Integer = Math.Max(objOld.X, 0)
+            Dim intHalf As Integer = DisplayedRowCount(False) \ 2
+            blnNoEvent = True
+            Try
+                CurrentCell = Me(intCol, Math.Max(0, row - intHalf))
+                CurrentCell = Me(intCol, Math.Min(RowCount - 1, row + intHalf))
+                If objOld.Y >= 0 Then SetCurrentCellAddressCore(objOld.X, objOld.Y, True, False, False)
+            Finally
+                blnNoEvent = False
+            End Try
         End Sub
 
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean

@@ -1,7 +1,7 @@
 ' FarPoint Spread for Windows Forms のシートの部品（列・行・見出し・フッター・フィルタバー・スタイル・罫線）の代替。
 ' このプロジェクト用に書いたもので、ベンダーのコードではない。
 ' デザイナが設定するものは値を持つだけ。画面に効くのは FpSpread がグリッドを組むときに読むもの
-' （列の Label・Width・Font・配置・色・Locked・TabStop・CellType、行の Height、見出しの Visible）。
+' （列の Label・Width・Font・配置・色・Locked・TabStop・Visible・CellType、行の Height、見出しの Visible）。
 Namespace FarPoint.Win.Spread
 
     Public Class Columns
@@ -36,9 +36,22 @@ Namespace FarPoint.Win.Spread
         Public Property BackColor As Color
         Public Property ForeColor As Color
         Public Property Resizable As Boolean = True
+        'シートの列なら、そのシート（Visible を変えたら画面の列を作り直す）
+        Friend objSheet As SheetView
+        Private blnVisible As Boolean = True
 
         Friend Sub New()
         End Sub
+
+        Public Property Visible As Boolean
+            Get
+                Return blnVisible
+            End Get
+            Set(value As Boolean)
+                blnVisible = value
+                If objSheet IsNot Nothing AndAlso objSheet.objOwner IsNot Nothing Then objSheet.objOwner.fnSyncLayout()
+            End Set
+        End Property
     End Class
 
     Public Class Rows
@@ -55,7 +68,8 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Public Class Row
-        Public Property Height As Single = 20.0!
+        '既定の高さ。20 では Mono の日本語フォントの文字が描かれないため 25
+        Public Property Height As Single = 25.0!
         Public Property Resizable As Boolean = True
 
         Friend Sub New()

@@ -143,7 +143,7 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(value As Integer)
                 Do While objColumnList.Count < value
-                    objColumnList.Add(New Column())
+                    objColumnList.Add(New Column() With {.objSheet = Me})
                 Loop
                 If objColumnList.Count > value Then objColumnList.RemoveRange(value, objColumnList.Count - value)
                 For Each objKey As Point In objData.Keys.Where(Function(k) k.X >= value).ToList()
