@@ -1,6 +1,6 @@
 #!/bin/bash
 # すべてをビルドし、テストを一時フォルダ（= テスト中の Application.StartupPath）で実行する。
-# 画面が要るので DISPLAY が無ければ xvfb-run で包む。
+# 画面が要るので、DISPLAY が無ければ使い捨ての Xvfb を立てる。
 set -e
 cd "$(dirname "$0")/.."
 # ONLY=J700 bash tests/run.sh: そのプログラムのテストだけ（開発中に使う）
@@ -14,15 +14,19 @@ fi
 work=$(mktemp -d)
 cp -r "$out"/. "$work/"
 cd "$work"
-run() { mono xunit.console.exe Tests.dll -noappdomain -parallel none -noshadow -xml results.xml "$@"; }
 set +e
-if [ -z "$DISPLAY" ]; then
-  xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none -noshadow -xml results.xml "$@"
-else
-  run "$@"
+if [ -z "${DISPLAY:-}" ]; then
+  # 空いている番号で使い捨ての画面を立てる（番号は Xvfb 自身が選ぶ）
+  Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$work/display" 2>/dev/null &
+  xvfb=$!
+  for _ in $(seq 50); do [ -s "$work/display" ] && break; sleep 0.2; done
+  export DISPLAY=":$(cat "$work/display")"
 fi
+mono xunit.console.exe Tests.dll -noappdomain -parallel none -noshadow -xml results.xml "$@"
 rc=$?
+[ -n "${xvfb:-}" ] && kill "$xvfb"
 set -e
+[ -f results.xml ] || exit 1
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("results.xml").getroot().find("assembly")
