@@ -64,6 +64,11 @@ Public Module TestSupport
                                     body()
                                 Catch ex As Exception
                                     failure = ex
+                                Finally
+                                    '開いたままのフォームを閉じ、後のテストの画面に残さない
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        f.Dispose()
+                                    Next
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
