@@ -69,6 +69,7 @@ Public Module TestSupport
                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         f.Dispose()
                                     Next
+                                    Application.DoEvents()
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)

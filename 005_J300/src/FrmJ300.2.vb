@@ -15,7 +15,6 @@ Partial Public Class FrmJ300
     Private components As System.ComponentModel.IContainer
 
     Private Sub sprdFurikae_LeaveCell(ByVal sender As Object, ByVal e As LeaveCellEventArgs) Handles sprdFurikae.LeaveCell
-        Dim ad As Integer
         '対象シートを設定
         Dim sprdFuri As New SheetView
         sprdFuri = sprdFurikae.Sheets(0)
@@ -207,7 +206,7 @@ conti:
         'プレビュー行の色を設定
         Dim retP As Integer
         If e.Row <> e.NewRow Then
-            retP = fnCheckFurikaeRow2(ad, objFurikae)
+            retP = fnCheckFurikaeRow2(e.Row, objFurikae)
             If retP = -1 Then
                 '次へ進ませない
                 sprdFuri.Cells(e.Row, 0, e.Row, 7).ForeColor = Color.Red
