@@ -43,40 +43,10 @@ Public Class J500Tests
         Return frm
     End Function
 
-    Private Shared Sub SetText(frm As Form, name As String, text As String)
-        CType(Field(frm, name), TextBox).Text = text
-    End Sub
-
-    'ボタンを押し、開いたプレビューのページを取って閉じる（開かなければ Nothing）
-    Private Shared Function Preview(frm As Form, button As String) As List(Of Page)
-        Dim pages As List(Of Page) = Nothing
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If f.GetType().Name = "FrmPreview" AndAlso f.Visible Then
-                                        pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
-                                        f.Close()
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            CType(Field(frm, button), Button).PerformClick()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
-        Return pages
-    End Function
-
     '科目（４桁）の REP_02 の行を「KFLG,借方,貸方,残高,相手科目」で
     Private Shared Function Rows(mcd As Integer) As List(Of String)
         Return Query("SELECT * FROM REP_02 WHERE KAMOKU_HOJYO_CD = ? ORDER BY SYLAL_NO", mcd).Rows.Cast(Of DataRow)().
             Select(Function(r) String.Join(",", r("KFLG"), r("NYUUKIN"), r("SYUKKINN"), r("ZANDAKA"), r("AITE_NAME"))).ToList()
-    End Function
-
-    Private Shared Function Texts(p As Page) As List(Of String)
-        Return p.Texts.Select(Function(t) t.Text).ToList()
     End Function
 
     <Fact>

@@ -1,6 +1,8 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Threading
+Imports GrapeCity.ActiveReports.Document.Section
+Imports GrapeCity.ActiveReports.Viewer.Win
 Imports Mono.Data.Sqlite
 
 'テスト用の補助：各プログラムと同じフォルダ（Application.StartupPath）にデータベースを作り、
@@ -138,5 +140,41 @@ Public Module TestSupport
         f.Show()
         Application.DoEvents()
     End Sub
+
+    'ボタンを押し、開いたプレビューのページを取って閉じる（開かなければ Nothing）
+    Public Function Preview(frm As Form, button As String) As List(Of Page)
+        Dim pages As List(Of Page) = Nothing
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                    If f.GetType().Name = "FrmPreview" AndAlso f.Visible Then
+                                        pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
+                                        f.Close()
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            CType(Field(frm, button), Button).PerformClick()
+        Finally
+            tm.Stop()
+            tm.Dispose()
+        End Try
+        Return pages
+    End Function
+
+    Public Function Texts(p As Page) As List(Of String)
+        Return p.Texts.Select(Function(t) t.Text).ToList()
+    End Function
+
+    Public Sub SetText(frm As Form, name As String, text As String)
+        CType(Field(frm, name), TextBox).Text = text
+    End Sub
+
+    '印刷（print/ に書かれたページの画像）の枚数
+    Public Function PrintedCount() As Integer
+        Dim folder = IO.Path.Combine(AppDir, "print")
+        Return If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.png").Length, 0)
+    End Function
 
 End Module

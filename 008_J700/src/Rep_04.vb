@@ -4,9 +4,10 @@ Public Class Rep_04
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         If Len(txtNAME_01.Text) > 8 Then txtNAME_01.Text = Left(txtNAME_01.Text, 8)
-        ' A row whose right-side name trims to "合計" gets a page break after it. NewPage stays set
-        ' on the section, so every other row must reset it to None.
-        If Trim(txtNAME_02.Text) = "合計" Then
+        ' A row whose right-side name reads "合計" without its spaces (the total row, written as
+        ' '合    計') gets a page break after it. NewPage stays set on the section, so every other
+        ' row must reset it to None.
+        If Replace(txtNAME_02.Text, " ", "") = "合計" Then
             Detail.NewPage = GrapeCity.ActiveReports.SectionReportModel.NewPage.After
         Else
             Detail.NewPage = GrapeCity.ActiveReports.SectionReportModel.NewPage.None

@@ -147,10 +147,10 @@ Public Class frmJ700
 
         ' Year, Month and Day parse the string, so a value that is not a valid date throws here,
         ' with no handler around it.
-        d = New Date(Year(strWKMonth), Month(strWKMonth), Day(strWKMonth))
+        d = New Date(Year(strWKMonth), Month(strWKMonth), DateAndTime.Day(strWKMonth))
         strFromDate = "999999"
 
-        d = New Date(Year(strToDate), Month(strToDate), Day(strToDate))
+        d = New Date(Year(strToDate), Month(strToDate), DateAndTime.Day(strToDate))
         ' This fixed value feeds DENPYO_NEN and DENPYO_NENGO: Mid(…, 3, 2) gives 99 and Left(…, 2)
         ' gives '99'.
         strHyoujiMonth = "999999"
@@ -542,6 +542,7 @@ Public Class frmJ700
                         Next
                     End If
                 Else
+                    If cn.State = ConnectionState.Open Then cn.Close()
                     Return 1
                 End If
             End If
@@ -573,7 +574,7 @@ Public Class frmJ700
         Else
             rep.Run()
 
-            frmPreview.ARViewer.Document = rep.Document
+            frmPreview.ARViewer1.Document = rep.Document
 
             frmPreview.Refresh()
             frmPreview.ShowDialog()

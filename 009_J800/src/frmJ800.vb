@@ -1,6 +1,7 @@
 Imports System.Data.OleDb
 Public Class frmJ800
     Dim serialNo As Integer
+    Public swnengou As String '年号
 
     ''' <summary>
     ''' Writes one REP_05 row on cn inside tran. kei(1)–kei(6) are the six months, kei(7) the
@@ -211,20 +212,20 @@ Public Class frmJ800
             workSyuuryouBi = Format(CInt(taisyouNen), "0000") & Format(objKaiinn.Kisyunbi, "0000")
             k_date = DateAdd(DateInterval.Month, 6, CDate(workKaisiBi))
             k_date = DateAdd(DateInterval.Day, -1, k_date)
-            workdate3 = Format(Year(k_date), "0000") & Format(Month(k_date), "00") & Format(Day(k_date), "00")
+            workdate3 = Format(Year(k_date), "0000") & Format(Month(k_date), "00") & Format(DateAndTime.Day(k_date), "00")
             workdate2 = Microsoft.VisualBasic.Left(workdate3, 4) & "/" & Mid(workdate3, 5, 2) & "/" & Microsoft.VisualBasic.Right(workdate3, 2)
         Else
             '次年
             k_date = DateAdd(DateInterval.Month, 6, CDate(workdate1))
-            workSyuuryouBi = Format(Year(k_date), "0000") & Format(Month(k_date), "00") & Format(Day(k_date), "00")
-            workKaisiBi = Format(Year(k_date), "0000") & "/" & Format(Month(k_date), "00") & "/" & Format(Day(k_date), "00")
+            workSyuuryouBi = Format(Year(k_date), "0000") & Format(Month(k_date), "00") & Format(DateAndTime.Day(k_date), "00")
+            workKaisiBi = Format(Year(k_date), "0000") & "/" & Format(Month(k_date), "00") & "/" & Format(DateAndTime.Day(k_date), "00")
             ' This must be yyyyMMdd, because workdate2 is cut from it by position.
             workdate3 = fnApp_KaikeiLastDate(CInt(taisyouNen))
             workdate2 = Microsoft.VisualBasic.Left(workdate3, 4) & "/" & Mid(workdate3, 5, 2) & "/" & Microsoft.VisualBasic.Right(workdate3, 2)
         End If
 
         '対象年分の変換（日付型から和暦変換）
-        wadatebase = New DateTime(CInt(taisyouNen), Month(CDate(workdate1)), Day(CDate(workdate1)))
+        wadatebase = New DateTime(CInt(taisyouNen), Month(CDate(workdate1)), DateAndTime.Day(CDate(workdate1)))
 
         swnengou = "999999"
 

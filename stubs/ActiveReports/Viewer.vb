@@ -33,10 +33,12 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             End Get
             Set(value As Document.SectionDocument)
                 m_document = value
-                For Each c As Control In m_pages.Controls
-                    CType(c, PictureBox).Image.Dispose()
-                Next
-                m_pages.Controls.Clear()
+                ' 外してから画像を捨てる（先に捨てると、外す時の再配置が捨てた画像の大きさを読んで落ちる）
+                Do While m_pages.Controls.Count > 0
+                    Dim pic As PictureBox = CType(m_pages.Controls(0), PictureBox)
+                    m_pages.Controls.Remove(pic)
+                    pic.Image.Dispose()
+                Loop
                 If value Is Nothing Then Exit Property
                 For Each p As Page In value.Pages
                     m_pages.Controls.Add(New PictureBox With {.Image = p.Render(96), .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(10)})
