@@ -21,6 +21,7 @@ if [ -z "${DISPLAY:-}" ]; then
   xvfb=$!
   for _ in $(seq 50); do [ -s "$work/display" ] && break; sleep 0.2; done
   export DISPLAY=":$(cat "$work/display")"
+  for _ in $(seq 50); do xdpyinfo >/dev/null 2>&1 && break; sleep 0.2; done
 fi
 mono xunit.console.exe Tests.dll -noappdomain -parallel none -noshadow -xml results.xml "$@"
 rc=$?

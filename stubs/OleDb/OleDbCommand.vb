@@ -4,7 +4,6 @@
 ' ＳＱＬ文は書かれたまま SQLite へ渡す。? のパラメータは名前を使わず、
 ' 追加した順に位置で結び付ける（Jet と同じ）。
 '======================================================================
-Imports System.Collections.Generic
 Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb

@@ -6,7 +6,6 @@
 ' 接続文字列は Data Source だけを読む。パスはそのまま、\ は / と読む。
 ' ファイルが無い時は、同じフォルダの aoiro6_h.sql から作成する。
 '======================================================================
-Imports System.Collections.Generic
 Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
