@@ -94,11 +94,6 @@ Partial Public Class FrmJ300
 #End Region
 
 #Region "科目一覧"
-    '科目一覧は「科目一覧表示」で出すので、開いたときは隠しておく
-    Private Sub FrmJ300_Load_KamokuItiran(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        pnlKamokuItiran.Visible = False
-    End Sub
-
     ''' <summary>
     ''' 会員の科目（親科目を除く）を科目コード順に、１行10科目ずつ「コード 科目名」で表示する。
     ''' コードは入力する形（補助のない科目は２桁）。
