@@ -65,22 +65,9 @@ Public Class J300FurikaeTests
 
     'body の間に開いたフォーム（メッセージボックスとメイン以外）を handle に渡す（handle が閉じる）
     Private Shared Sub WithDialog(body As Action, handle As Action(Of Form))
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If f.Visible AndAlso f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then
-                                        tm.Stop()
-                                        handle(f)
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            body()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
+        WhileOpen(body, Sub(f)
+                            If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then handle(f)
+                        End Sub)
     End Sub
 
     <Fact>

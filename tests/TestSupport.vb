@@ -116,14 +116,27 @@ Public Module TestSupport
     Public Function Messages(body As Action, ParamArray answers() As DialogResult) As List(Of String)
         Dim texts As New List(Of String)
         Dim queue As New Queue(Of DialogResult)(answers)
+        WhileOpen(body, Sub(f)
+                            If f.GetType().Name = "MessageBoxForm" Then
+                                texts.Add(CStr(Field(f, "msgbox_text")))
+                                f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                            End If
+                        End Sub)
+        Return texts
+    End Function
+
+    ''' <summary>
+    ''' body の間、見えているフォームを 50ms ごとに handle へ渡す（handle は要るものを選んで閉じる）。
+    ''' handle の間はタイマーを止め、handle の中の処理で同じフォームを二度渡さない。
+    ''' </summary>
+    Public Sub WhileOpen(body As Action, handle As Action(Of Form))
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
+                                tm.Stop()
                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                        texts.Add(CStr(Field(f, "msgbox_text")))
-                                        f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
-                                    End If
+                                    If f.Visible Then handle(f)
                                 Next
+                                tm.Start()
                             End Sub
         tm.Start()
         Try
@@ -132,8 +145,7 @@ Public Module TestSupport
             tm.Stop()
             tm.Dispose()
         End Try
-        Return texts
-    End Function
+    End Sub
 
     'フォームを表示して Load を走らせる
     Public Sub ShowForm(f As Form)
@@ -144,22 +156,13 @@ Public Module TestSupport
     'ボタンを押し、開いたプレビューのページを取って閉じる（開かなければ Nothing）
     Public Function Preview(frm As Form, button As String) As List(Of Page)
         Dim pages As List(Of Page) = Nothing
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If f.GetType().Name = "FrmPreview" AndAlso f.Visible Then
-                                        pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
-                                        f.Close()
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            CType(Field(frm, button), Button).PerformClick()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
+        WhileOpen(Sub() CType(Field(frm, button), Button).PerformClick(),
+                  Sub(f)
+                      If f.GetType().Name = "FrmPreview" Then
+                          pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
+                          f.Close()
+                      End If
+                  End Sub)
         Return pages
     End Function
 
