@@ -337,44 +337,12 @@ Public Class FrmJ500
     End Function
 
     ''' <summary>
-    ''' プレビュー・印刷の前の入力チェック。空の月は CInt より先に見る。True で実行してよい。
-    ''' </summary>
-    Function fnInputCheck() As Boolean
-
-        If txtTuki.Text = "" Then
-            MessageBox.Show("開始月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki.SelectAll()
-            txtTuki.Focus()
-        ElseIf txtTuki2.Text = "" Then
-            MessageBox.Show("終了月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki2.SelectAll()
-            txtTuki2.Focus()
-        ElseIf CInt(txtTuki.Text) < 1 Or CInt(txtTuki.Text) > 12 Then
-            MessageBox.Show("開始月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki.SelectAll()
-            txtTuki.Focus()
-        ElseIf CInt(txtTuki2.Text) < 1 Or CInt(txtTuki2.Text) > 12 Then
-            MessageBox.Show("終了月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki2.SelectAll()
-            txtTuki2.Focus()
-        ElseIf Trim(txtSNo.Text) = "" Then
-            MessageBox.Show("枝番が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtSNo.SelectAll()
-            txtSNo.Focus()
-        Else
-            Return True
-        End If
-        Return False
-
-    End Function
-
-    ''' <summary>
     ''' チェックの後、帳票を作る（Idx 0: 印刷、1: プレビュー）。範囲と枝番の誤りはここで知らせる。
     ''' </summary>
     Sub sbReport(ByVal Idx As Integer)
         Dim intI As Integer
 
-        If fnInputCheck() = False Then Exit Sub
+        If commonApp.fnAppChkTukiSNo(txtTuki, txtTuki2, txtSNo) = False Then Exit Sub
 
         Cursor = Cursors.WaitCursor
         intI = fnReportControl(Idx)

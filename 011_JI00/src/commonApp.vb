@@ -1859,5 +1859,40 @@ Module commonApp
 
 
     End Function
+    '======================================================================
+    '機能：開始月・終了月と枝番の入力チェック
+    '
+    '引数：  開始月・終了月・枝番のテキストボックス
+    '戻値：　True  （正しい）
+    '　　　　False （不正。メッセージを出し、その欄を選ぶ）
+    '======================================================================
+    Public Function fnAppChkTukiSNo(ByVal txtTuki As TextBox, ByVal txtTuki2 As TextBox, ByVal txtSNo As TextBox) As Boolean
+
+        If txtTuki.Text = "" Then
+            MessageBox.Show("開始月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txtTuki.SelectAll()
+            txtTuki.Focus()
+        ElseIf txtTuki2.Text = "" Then
+            MessageBox.Show("終了月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txtTuki2.SelectAll()
+            txtTuki2.Focus()
+        ElseIf CInt(txtTuki.Text) < 1 Or CInt(txtTuki.Text) > 12 Then
+            MessageBox.Show("開始月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txtTuki.SelectAll()
+            txtTuki.Focus()
+        ElseIf CInt(txtTuki2.Text) < 1 Or CInt(txtTuki2.Text) > 12 Then
+            MessageBox.Show("終了月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txtTuki2.SelectAll()
+            txtTuki2.Focus()
+        ElseIf Trim(txtSNo.Text) = "" Then
+            MessageBox.Show("枝番が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txtSNo.SelectAll()
+            txtSNo.Focus()
+        Else
+            Return True
+        End If
+        Return False
+
+    End Function
     Public Const constTEKIYOU_CODE As Long = 99999
 End Module

@@ -362,39 +362,6 @@ Public Class frmJI00
 
     End Function
 
-    ''' <summary>
-    ''' 月と枝番の入力チェック。不正な時はメッセージを出してその欄へ移り、False を返す。
-    ''' </summary>
-    Function fnCheckInput() As Boolean
-
-        If txtTuki.Text = "" Then
-            MessageBox.Show("開始月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki.SelectAll()
-            txtTuki.Focus()
-        ElseIf txtTuki2.Text = "" Then
-            MessageBox.Show("終了月が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki2.SelectAll()
-            txtTuki2.Focus()
-        ElseIf CInt(txtTuki.Text) < 1 Or CInt(txtTuki.Text) > 12 Then
-            MessageBox.Show("開始月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki.SelectAll()
-            txtTuki.Focus()
-        ElseIf CInt(txtTuki2.Text) < 1 Or CInt(txtTuki2.Text) > 12 Then
-            MessageBox.Show("終了月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki2.SelectAll()
-            txtTuki2.Focus()
-        ElseIf Trim(txtSNo.Text) = "" Then
-            MessageBox.Show("枝番が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtSNo.SelectAll()
-            txtSNo.Focus()
-        Else
-            Return True
-        End If
-
-        Return False
-
-    End Function
-
     Private Sub frmJI00_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
         'Enter で次の項目へ
@@ -497,26 +464,22 @@ Public Class frmJI00
     End Sub
 
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
-
-        If fnCheckInput() = False Then Exit Sub
-
-        Cursor = Cursors.WaitCursor
-        If fnReportControl(1) = 1 Then
-            Cursor = Cursors.Default
-            MessageBox.Show("開始月、終了月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            txtTuki.SelectAll()
-            txtTuki.Focus()
-        End If
-        Cursor = Cursors.Default
-
+        sbReport(1)
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        sbReport(0)
+    End Sub
 
-        If fnCheckInput() = False Then Exit Sub
+    ''' <summary>
+    ''' チェックの後、帳票を作る（Idx 0: 印刷、1: プレビュー）。範囲の誤りはここで知らせる。
+    ''' </summary>
+    Sub sbReport(ByVal Idx As Integer)
+
+        If commonApp.fnAppChkTukiSNo(txtTuki, txtTuki2, txtSNo) = False Then Exit Sub
 
         Cursor = Cursors.WaitCursor
-        If fnReportControl(0) = 1 Then
+        If fnReportControl(Idx) = 1 Then
             Cursor = Cursors.Default
             MessageBox.Show("開始月、終了月の入力が不正です。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtTuki.SelectAll()
