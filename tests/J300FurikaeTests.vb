@@ -170,6 +170,34 @@ Public Class J300FurikaeTests
     End Sub
 
     <Fact>
+    Public Sub 読み込んだ相手先付きの伝票は行を打って保存しても残り_日計表の行にも右クリックで相手先が付き_保存のあと日を選び直せる()
+        Setup()
+        Exec("INSERT INTO MST_KAMOKU (KAIINN_NO, KAIINN_SNO, MKAMOKU_CD, KAMOKU_CD, HOJYO_CD, KAMOKU_NAME, KAMOKU_ZAN, KAMOKU_HOJYO, KAMOKU_INPGNO, KAMOKU_YOBI5) VALUES (123, 1, 2100, 21, 0, '借入金', 1, 0, 0, 0)")
+        Exec("INSERT INTO DAT_SIWAKE (KAIINN_NO, KAIINN_SNO, DENPYO_DATE, DENPYO_SYL, KARI_MKAMOKU_CD, KASI_MKAMOKU_CD, DENPYO_KINGAKU, DENPYO_TEKIYOU, AITESAKI_CD) VALUES (123, 1, 20240415, 1, 2100, 1300, 15000, '振込', 1)")
+        OnUiThread(
+            Sub()
+                Dim frm = Confirm()
+                Dim texts = Messages(Sub() Slip(frm, 1, "1000", "32", "11"))
+                '日計表の普通預金の行（出金欄の先頭、行1）の摘要欄を右クリックして相手先を選ぶ
+                CType(Field(frm, "TabControl1"), TabControl).SelectedIndex = 0
+                Dim nik = CType(Field(frm, "sprdNikkei"), FpSpread)
+                nik.Sheets(0).Cells(1, 0).Value = 5000D
+                WithDialog(Sub() Raise(nik.Controls(0), "OnCellMouseClick", New DataGridViewCellMouseEventArgs(4, 1, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))),
+                           Sub(f)
+                               CType(Field(f, "lstAitesaki"), ListBox).SelectedIndex = 1
+                               CType(Field(f, "cmdOK"), Button).PerformClick()
+                           End Sub)
+                texts.AddRange(Messages(Sub() CType(Field(frm, "cmdUp"), Button).PerformClick()))
+                Assert.Empty(texts)
+                Assert.True(CType(Field(frm, "txtDenpyouTukihi"), TextBox).Enabled)
+                frm.Dispose()
+            End Sub)
+        Assert.Equal({"2100/1300 15000 振込 1", "3200/1100 1000  0", "1300/1100 5000 甲銀行 1"},
+                     Query("Select KARI_MKAMOKU_CD, KASI_MKAMOKU_CD, DENPYO_KINGAKU, DENPYO_TEKIYOU, AITESAKI_CD From DAT_SIWAKE Order By DENPYO_SYL").Rows.Cast(Of DataRow) _
+                         .Select(Function(r) String.Format("{0}/{1} {2} {3} {4}", r(0), r(1), CDec(r(2)), r(3), r(4))))
+    End Sub
+
+    <Fact>
     Public Sub コマンドがあれば伝票を埋め_無ければ知らせる()
         Setup()
         OnUiThread(

@@ -182,6 +182,11 @@ Public Class J300Tests
                 nik.Cells(1, 1).Value = 1000.0
                 nik.Cells(1, 2).Value = "13"
                 nik.Cells(3, 0).Value = 2000.0
+                '日計表のタブの行削除はカーソル行の入力を消し、合計を計算し直す（振替伝票の行は消さない）
+                nik.Cells(4, 0).Value = 700.0
+                nik.SetActiveCell(4, 0)
+                Field(frm, "cmdDelRow").PerformClick()
+                Assert.Equal("|事業主貸|2000", RowText(nik, 4, 0, 3) & "|" & RowText(nik, 5, 0))
                 '振替伝票：借方・貸方が同じ科目の行は断られ、何も書かれない
                 furi.RowCount = 3
                 furi.Cells(1, 0).Value = "0415"

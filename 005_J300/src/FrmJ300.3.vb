@@ -233,6 +233,7 @@ Partial Public Class FrmJ300
 
         sheetView = sprdFurikae.Sheets(0)
         sheetView.RowCount = 0
+        gChangeKamokuCodeF = 0
         dicNikkeiSyl.Clear()
         txtKajiSyouhi.Text = ""
         lblNyuGenkin.Text = ""
@@ -472,6 +473,7 @@ loop_fnLoadDay:
         If objFurikae.税区分コード <> 0 Then sheetView.Cells(iRow, 11).Value = objFurikae.税区分コード
         sheetView.Cells(iRow, 12).Value = objFurikae.税区分
         If objFurikae.摘要コード <> 0 Then sheetView.Cells(iRow, 13).Value = objFurikae.摘要コード
+        sheetView.Cells(iRow, 14).Value = objFurikae.LeaveCellFlg
         sheetView.Cells(iRow, 15).Value = objFurikae.日付
         sheetView.Cells(iRow, 16).Value = objFurikae.伝票シリアル番号
     End Sub
@@ -537,6 +539,28 @@ loop_fnLoadDay:
     Private Sub sprdNikkei_Change(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprdNikkei.Change
         Call fnCalcHonjituGenkin()
     End Sub
+
+    '日計表の入力できる科目の行か（合計行と伝票数２以上の行は除く）
+    Private Function fnNikkeiInputRow(ByVal iRow As Integer) As Boolean
+        If iRow < 0 Or iRow = glInpRow Or iRow >= glOutRow Then Return False
+        Return CInt(common.NCK(sprdNikkei.Sheets(0).Cells(iRow, 9).Value, "0")) < 2
+    End Function
+
+    ''' <summary>
+    ''' 日計表の行の入力（現金・現金以外・コードと科目名・摘要・相手先・税区分）を消し、本日現金残高を計算し直す。
+    ''' 行は科目ごとに決まっているので残す。合計行と伝票数２以上の行はそのまま。
+    ''' </summary>
+    Private Sub fnClearNikkeiRow(ByVal iRow As Integer)
+        Dim sheetView As FarPoint.Win.Spread.SheetView = sprdNikkei.Sheets(0)
+
+        If fnNikkeiInputRow(iRow) = False Then Exit Sub
+        For Each iCol As Integer In New Integer() {0, 1, 2, 4, 10, 11, 12, 13}
+            sheetView.Cells(iRow, iCol).Value = ""
+        Next
+        sheetView.Cells(iRow, 3).Value = sheetView.Cells(iRow, 8).Value
+        sheetView.Cells(iRow, 2, iRow, 2).Locked = False
+        Call fnCalcHonjituGenkin()
+    End Sub
 #End Region
 
 #Region "保存・削除"
@@ -570,6 +594,7 @@ loop_fnLoadDay:
         Me.Cursor = Cursors.WaitCursor
         If fnSaveSiwake() = 0 Then
             fnLoadDay()
+            ContorolEnabled("初期")
         End If
         Me.Cursor = Cursors.Default
     End Sub
@@ -758,6 +783,7 @@ loop_fnLoadDay:
         End Try
 
         fnLoadDay()
+        ContorolEnabled("初期")
     End Sub
 #End Region
 

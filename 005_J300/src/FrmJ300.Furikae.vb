@@ -43,9 +43,10 @@ Partial Public Class FrmJ300
     ''' <summary>
     ''' 打ち直したのが科目コード（列3・5）なら科目コード変更（1）とし、そのセルを離れるときのチェックで
     ''' 摘要・相手先・税区分を消させる。ほかの列を打ったら 0 に戻す（前の科目コードの変更を持ち越さない）。
-    ''' 最後の行（空行）に打ったら次の空行を足す。
+    ''' 打った行は未チェック（列14 = -1）にする。最後の行（空行）に打ったら次の空行を足す。
     ''' </summary>
     Private Sub sprdFurikae_Change(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles sprdFurikae.Change
+        sprdFurikae.Sheets(0).Cells(e.Row, 14).Value = -1
         If e.Column = 3 Or e.Column = 5 Then
             gChangeKamokuCodeF = 1
         Else
@@ -60,12 +61,17 @@ Partial Public Class FrmJ300
 #Region "行削除"
     ''' <summary>
     ''' 振替伝票のカーソル行を削除し、下の行を詰める。最後の行（空行）は削除しない。
+    ''' 日計表のタブでは、カーソル行の入力を消す（fnClearNikkeiRow）。
     ''' </summary>
     Private Sub cmdDelRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelRow.Click
         Dim sheetView As FarPoint.Win.Spread.SheetView = sprdFurikae.Sheets(0)
         Dim iRow As Integer = sheetView.ActiveRowIndex
         Dim iCol As Integer
 
+        If TabControl1.SelectedIndex = 0 Then
+            Call fnClearNikkeiRow(sprdNikkei.Sheets(0).ActiveRowIndex)
+            Exit Sub
+        End If
         If iRow < 0 Or iRow >= sheetView.RowCount - 1 Then Exit Sub
         For r As Integer = iRow To sheetView.RowCount - 2
             For iCol = 0 To sheetView.ColumnCount - 1
@@ -81,14 +87,18 @@ Partial Public Class FrmJ300
 
 #Region "摘要の設定（摘要欄の右クリック）"
     ''' <summary>
-    ''' 振替伝票の摘要欄（列7）を右クリックすると、その行の摘要の設定（frmTekiyou）を開く。
+    ''' 振替伝票の摘要欄（列7）、日計表の摘要欄（列4、入力できる科目の行）を右クリックすると、
+    ''' その行の摘要の設定（frmTekiyou）を開く。
     ''' </summary>
-    Private Sub sprdFurikae_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprdFurikae.CellClick
+    Private Sub sprdFurikae_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprdFurikae.CellClick, sprdNikkei.CellClick
         Dim frmTekiyou As frmTekiyou
+        Dim bNikkei As Boolean = (sender Is sprdNikkei)
 
-        If e.Button <> MouseButtons.Right Or e.Column <> 7 Or e.Row < 0 Then Exit Sub
-        sprdFurikae.Sheets(0).SetActiveCell(e.Row, e.Column)
+        If e.Button <> MouseButtons.Right Or e.Column <> If(bNikkei, 4, 7) Or e.Row < 0 Then Exit Sub
+        If bNikkei And fnNikkeiInputRow(e.Row) = False Then Exit Sub
+        CType(sender, FarPoint.Win.Spread.FpSpread).Sheets(0).SetActiveCell(e.Row, e.Column)
         frmTekiyou = New frmTekiyou
+        frmTekiyou.bNikkei = bNikkei
         frmTekiyou.ShowDialog()
     End Sub
 #End Region

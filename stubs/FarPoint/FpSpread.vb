@@ -364,6 +364,20 @@ Namespace FarPoint.Win.Spread
             RaiseEvent CellClick(Me, New CellClickEventArgs(e.Button, e.RowIndex, e.ColumnIndex))
         End Sub
 
+        ''' <summary>
+        ''' Delete キー：編集中でなければ今のセルの値を消し、打って消したときと同じく Change を起こす。
+        ''' </summary>
+        Friend Function fnClearCell() As Boolean
+            Dim objCell As DataGridViewCell = objGrid.CurrentCell
+            If objSheets.Count = 0 OrElse objCell Is Nothing OrElse objGrid.IsCurrentCellInEditMode OrElse
+               ActiveSheet.fnIsLocked(objCell.RowIndex, objCell.ColumnIndex) Then Return False
+            If ActiveSheet.fnUserEdit(objCell.RowIndex, objCell.ColumnIndex, "") Then
+                objGrid.InvalidateCell(objCell)
+                RaiseEvent Change(Me, New ChangeEventArgs(objCell.RowIndex, objCell.ColumnIndex))
+            End If
+            Return True
+        End Function
+
         Private Sub objGrid_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles objGrid.CellEndEdit
             If Not blnEdited Then Exit Sub
             blnEdited = False
@@ -382,6 +396,7 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly objSpread As FpSpread
         'コードによる移動や作り直しの間は LeaveCell を起こさず、シートのアクティブセルも変えない
         Friend blnNoEvent As Boolean
+        Private blnRightButton As Boolean
 
         Friend Sub New(ByVal spread As FpSpread)
             objSpread = spread
@@ -410,9 +425,16 @@ Namespace FarPoint.Win.Spread
             objSpread.fnSyncActiveCell()
         End Sub
 
+        'Mono のグリッドは今のセルをクリックすると（右ボタンでも）編集を始めるので、右ボタンでは始めない
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            blnRightButton = (e.Button = MouseButtons.Right)
+            MyBase.OnMouseDown(e)
+            blnRightButton = False
+        End Sub
+
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             If Not objSpread.fnBeforeMove(CurrentCellAddress.Y, CurrentCellAddress.X, rowIndex, columnIndex) Then Return False
-            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick AndAlso Not blnRightButton)
         End Function
 
         Friend Sub fnMoveTo(ByVal columnIndex As Integer, ByVal rowIndex As Integer)
@@ -447,6 +469,11 @@ Namespace FarPoint.Win.Spread
                 Return blnRet
             End If
             Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If keyData = Keys.Delete AndAlso objSpread.fnClearCell() Then Return True
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
         Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
