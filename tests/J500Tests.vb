@@ -18,11 +18,12 @@ Public Class J500Tests
              mcd, mcd \ 100, mcd Mod 100, name, zan, hojyo, kisyuzan)
     End Sub
 
-    '会員 123-1（2024年度、1月始まり）。現金と売上は２月に40件、普通預金は補助科目Ａ銀行・Ｂ銀行を持つ
+    '会員 123-1（2024年度、1月始まり、消費税区分 1）。現金と売上は２月に40件、普通預金は補助科目Ａ銀行・Ｂ銀行を持つ
     Private Shared Sub AddLedger()
         NewDatabase()
         syl = 0
-        Exec("INSERT INTO MST_KAIINN (KAIINN_NO,KAIINN_SNO,KAIINN_OUT,KAIINN_SYOUGOU,KAIINN_NEN,KAIINN_KISYUBI,KAIINN_ZEIKUBUN) VALUES (123,1,1,'青空商店',2024,101,0)")
+        Exec("INSERT INTO MST_KAIINN (KAIINN_NO,KAIINN_SNO,KAIINN_OUT,KAIINN_SYOUGOU,KAIINN_NEN,KAIINN_KISYUBI,KAIINN_ZEIKUBUN) VALUES (123,1,1,'青空商店',2024,101,1)")
+        Exec("INSERT INTO MST_ZEIKUBUN (KAIINN_NO,KAIINN_ZEIKUBUN,ZEI_KUBUN_CD,ZEI_KUBUN) VALUES (123,1,1,'課税売上8%'),(123,2,1,'別の区分')")
         Kamoku(1100, "現金", 0, 0, 10000)
         Kamoku(1300, "普通預金", 0, 1, 5000)
         Kamoku(1301, "Ａ銀行", 0, 0, 5000)
@@ -35,6 +36,7 @@ Public Class J500Tests
         Next
         Siwake(20240305, 1301, 1100, 3000, "預入")
         Siwake(20240306, 1302, 1301, 2000, "振替")
+        Exec("UPDATE DAT_SIWAKE SET ZEI_KUBUN_CD = 1, KEIGENZEIRITU_CD = 1 WHERE DENPYO_SYL = 2")
     End Sub
 
     Private Shared Function OpenForm() As Form
@@ -72,11 +74,14 @@ Public Class J500Tests
                 Assert.Equal({"0,3000,,8000,現金", "0,2000,2000,8000,Ａ銀行", "3,5000,2000,8000,", "2,5000,2000,8000,"}, Rows(1300))
                 '売上は貸方残
                 Assert.Equal("2,,4000,5000,", Rows(5100).Last())
+                '明細には仕訳の税区分名（会員の消費税区分のもの）と軽減税率の印
+                Assert.Equal({"課税売上8%※", ""}, Query("SELECT ZEI_KUBUN || REP02_KEIGENZEIRITU_NAME FROM REP_02 WHERE KAMOKU_HOJYO_CD = 5100 ORDER BY SYLAL_NO LIMIT 2").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
 
                 '現金２頁、普通預金１頁、売上２頁。現金の２頁目の繰越は１頁目の最後の残高（37行目）
                 Assert.Equal(5, pages.Count)
                 Assert.Contains("元　帳", Texts(pages(0)))
                 Assert.Contains("11,000", Texts(pages(0)))
+                Assert.Contains("※", Texts(pages(0)))
                 Assert.Contains("現金", Texts(pages(1)))
                 Assert.Contains("14,700", Texts(pages(1)))
                 Assert.Contains("普通預金", Texts(pages(2)))
@@ -118,17 +123,19 @@ Public Class J500Tests
     End Sub
 
     <Fact>
-    Public Sub 月の範囲と枝番の誤りを断り会計年度をまたぐ範囲は受け付ける()
+    Public Sub 月の範囲と枝番の誤りを断り_会計年度をまたぐ範囲は受け付けて印字対象が無いことを知らせる()
         NewDatabase()
         Exec("INSERT INTO MST_KAIINN (KAIINN_NO,KAIINN_SNO,KAIINN_OUT,KAIINN_NEN,KAIINN_KISYUBI) VALUES (123,1,1,2024,401)")
         OnUiThread(
             Sub()
                 Dim frm = OpenForm()
+                '最後の 10月～3月は４月始まりなので翌年３月までで範囲の誤りではなく、科目が無いので印字対象が無い
                 Dim cases = {({"", "03", "1"}, "開始月が指定されていません。"),
                              ({"04", "13", "1"}, "終了月の入力が不正です。"),
                              ({"03", "04", "1"}, "開始月、終了月の入力が不正です。"),
                              ({"04", "03", ""}, "枝番が指定されていません。"),
-                             ({"04", "03", "2"}, "会員情報がありません。")}
+                             ({"04", "03", "2"}, "会員情報がありません。"),
+                             ({"10", "03", "1"}, "印字対象データはありません。")}
                 For Each c In cases
                     SetText(frm, "txtTuki", c.Item1(0))
                     SetText(frm, "txtTuki2", c.Item1(1))
@@ -137,13 +144,6 @@ Public Class J500Tests
                     Assert.Equal({c.Item2}, Messages(Sub() pages = Preview(frm, "cmdPrev")))
                     Assert.Null(pages)
                 Next
-
-                '４月始まりの 10月～3月は翌年３月まで
-                SetText(frm, "txtTuki", "10")
-                SetText(frm, "txtSNo", "1")
-                Dim shown As List(Of Page) = Nothing
-                Assert.Empty(Messages(Sub() shown = Preview(frm, "cmdPrev")))
-                Assert.NotNull(shown)
                 frm.Dispose()
             End Sub)
     End Sub

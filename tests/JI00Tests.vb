@@ -60,6 +60,11 @@ Public Class JI00Tests
         ClickAt(r.X + r.Width \ 2, r.Y + r.Height \ 2)
     End Sub
 
+    '勘定科目の一覧（ラベル「勘定科目」の右）の先頭の科目を選ぶ
+    Private Shared Sub ChooseFirstKamoku(w As Dictionary(Of String, Rectangle))
+        ClickAt(w("勘定科目").X + 177, w("勘定科目").Y + 8)
+    End Sub
+
     Private Shared Function WaitFor(cond As Func(Of Boolean)) As Boolean
         Dim limit = Now.AddSeconds(40)
         Do Until cond()
@@ -120,6 +125,7 @@ Public Class JI00Tests
         Dim title As String = Nothing
         '印刷範囲の開始月を２月にする（月分～ の左の入力欄）
         Dim pages = PrintByProgram("0", Sub(w)
+                                           ChooseFirstKamoku(w)
                                            ClickAt(w("月分～").X - 20, w("月分～").Y + 8)
                                            Sh("xdotool type 2")
                                        End Sub, title)
@@ -162,8 +168,7 @@ Public Class JI00Tests
         Siwake(20240120, 5700, 3100, 40000, 1)
 
         Dim title As String = Nothing
-        Dim pages = PrintByProgram("1", Sub(w)
-                                        End Sub, title)
+        Dim pages = PrintByProgram("1", AddressOf ChooseFirstKamoku, title)
 
         Assert.Equal("青色会計ソフトVer6.0<買掛帳>", title)
         Assert.Equal({"1,丙製作所,0,1,20,仕入,,40000,70000,30000",
@@ -177,7 +182,7 @@ Public Class JI00Tests
     End Sub
 
     <Fact>
-    Public Sub 枝番と月の誤りを断り相手先の無い科目は何も印刷しない()
+    Public Sub 枝番と月の誤りを断り相手先の無い科目は何も印刷せず_科目は選ぶまで印刷しない()
         AddMember()
         Kamoku(1400, "売掛金", 0)
         Exec("INSERT INTO REP_06 (SYLAL_NO, KFLG, ZANDAKA) VALUES (1, 0, 0)")
@@ -205,6 +210,12 @@ Public Class JI00Tests
                     Next
                     Assert.Equal({c.Item2}, Messages(Sub() CType(Field(frm, "cmdPrint"), Button).PerformClick()))
                 Next
+
+                '相手先のある科目が一覧に出ても、初めは選ばれていない
+                Aite(1400, 1, "甲商事", 0)
+                Raise(Field(frm, "txtSNo"), "OnValidating", New ComponentModel.CancelEventArgs())
+                Assert.Equal(-1, CType(Field(frm, "lstKamoku"), ListBox).SelectedIndex)
+                Assert.Equal({"勘定科目が指定されていません。"}, Messages(Sub() CType(Field(frm, "cmdPrev"), Button).PerformClick()))
                 frm.Dispose()
             End Sub)
         Assert.Equal(before, printed())

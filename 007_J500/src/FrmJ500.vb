@@ -12,6 +12,8 @@ Public Class FrmJ500
     '印刷範囲（yyyymmdd）
     Dim strFromDate As String
     Dim strToDate As String
+    '税区分マスタ（仕訳の税区分名を引く）
+    Dim tbZeikubun As DataTable
 
     ''' <summary>
     ''' REP_02 を空にして、すぐに確定する（登録のトランザクションの外）。0 か -1 を返す。
@@ -39,18 +41,19 @@ Public Class FrmJ500
 
     ''' <summary>
     ''' REP_02 に１行追加する（呼び出し元の接続とトランザクション）。借方・貸方の 0 は NULL、
-    ''' 残高と繰越は 0 でも書く（Rep_02 が全行の残高を読むため）。0 か -1 を返す。
+    ''' 残高と繰越は 0 でも書く（Rep_02 が全行の残高を読むため）。税区分名と軽減税率の印（※）は明細の行だけ。0 か -1 を返す。
     ''' </summary>
     Function fnInsertData(ByVal cn As OleDbConnection, ByVal tran As OleDbTransaction, ByVal strMKamoku As String, ByVal strKamokuName As String,
                           ByVal tuki As Object, ByVal hi As Object, ByVal strTekiyou As String, ByVal strAite As String,
-                          ByVal kari As Decimal, ByVal kasi As Decimal, ByVal zandaka As Decimal, ByVal kurikosi As Decimal, ByVal kflg As Integer) As Integer
+                          ByVal kari As Decimal, ByVal kasi As Decimal, ByVal zandaka As Decimal, ByVal kurikosi As Decimal, ByVal kflg As Integer,
+                          Optional ByVal strZei As String = "", Optional ByVal strKeigen As String = "") As Integer
         Dim sSQL As String
         Dim cm As OleDbCommand
 
         sSQL = "Insert Into REP_02("
         sSQL &= "SYLAL_NO,SYOUGOU,DENPYO_NEN,DENPYO_TUKI,DENPYO_HI,NENGOU,KAMOKU_CD,KAMOKU_HOJYO_CD,KAMOKU,"
-        sSQL &= "TEKIYOU_NAME,AITE_NAME,NYUUKIN,SYUKKINN,ZANDAKA,KURIKOSI,KFLG"
-        sSQL &= ") VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+        sSQL &= "TEKIYOU_NAME,AITE_NAME,NYUUKIN,SYUKKINN,ZANDAKA,KURIKOSI,KFLG,ZEI_KUBUN,REP02_KEIGENZEIRITU_NAME"
+        sSQL &= ") VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
         Try
             cm = New OleDbCommand(sSQL, cn)
@@ -73,6 +76,8 @@ Public Class FrmJ500
             cm.Parameters.AddWithValue("?", zandaka)                                    '残高
             cm.Parameters.AddWithValue("?", kurikosi)                                   '繰越
             cm.Parameters.AddWithValue("?", kflg)                                       '0:明細 3:月計 2:合計
+            cm.Parameters.AddWithValue("?", strZei)                                     '税区分
+            cm.Parameters.AddWithValue("?", strKeigen)                                  '軽減税率
             cm.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -100,6 +105,7 @@ Public Class FrmJ500
         Dim strSQL As String
         Dim strDate As String
         Dim strAite As String
+        Dim strZei As String
         Dim intI As Integer
         Dim zanKubun As Integer
         Dim kurikosi As Decimal
@@ -132,8 +138,8 @@ Public Class FrmJ500
         zanKubun = objKamoku.ZanKubun
 
         '範囲内の仕訳
-        strSQL = "Select DENPYO_TUKI,DENPYO_HI,DENPYO_DATE,KARI_MKAMOKU_CD,KARI_KAMOKU_CD,KASI_MKAMOKU_CD,KASI_KAMOKU_CD,DENPYO_KINGAKU,DENPYO_TEKIYOU"
-        strSQL &= " From DAT_SIWAKE"
+        strSQL = "Select DENPYO_TUKI,DENPYO_HI,DENPYO_DATE,KARI_MKAMOKU_CD,KARI_KAMOKU_CD,KASI_MKAMOKU_CD,KASI_KAMOKU_CD,DENPYO_KINGAKU,DENPYO_TEKIYOU,"
+        strSQL &= "ZEI_KUBUN_CD,KEIGENZEIRITU_CD From DAT_SIWAKE"
         strSQL &= " Where KAIINN_NO = ? And KAIINN_SNO = ?"
         strSQL &= " And DENPYO_DATE >= ? And DENPYO_DATE <= ?"
         strSQL &= " And (KARI_" & strKey & " = ? Or KASI_" & strKey & " = ?)"
@@ -193,6 +199,12 @@ Public Class FrmJ500
                 strAite = ""
             End If
 
+            '税区分名（会員の消費税区分の税区分マスタ）
+            strZei = ""
+            For Each drZei As DataRow In tbZeikubun.Select("KAIINN_ZEIKUBUN = " & objKaiinn.Zeikubun & " And ZEI_KUBUN_CD = " & CInt(NCK(row("ZEI_KUBUN_CD").ToString, "0")))
+                strZei = drZei("ZEI_KUBUN").ToString
+            Next
+
             '残高は残額区分の側で計算する（0:借方残）
             If zanKubun = 0 Then
                 zandaka = zandaka + kari - kasi
@@ -206,7 +218,8 @@ Public Class FrmJ500
 
             tuki = row("DENPYO_TUKI")
             hi = row("DENPYO_HI")
-            If fnInsertData(cn, tran, strMKamoku, strKamokuName, tuki, hi, row("DENPYO_TEKIYOU").ToString, strAite, kari, kasi, zandaka, kurikosi, 0) <> 0 Then Return -1
+            If fnInsertData(cn, tran, strMKamoku, strKamokuName, tuki, hi, row("DENPYO_TEKIYOU").ToString, strAite, kari, kasi, zandaka, kurikosi, 0,
+                            strZei, If(CInt(NCK(row("KEIGENZEIRITU_CD").ToString, "0")) <> 0, "※", "")) <> 0 Then Return -1
         Next
 
         '最後の月の月計と、科目の合計
@@ -256,7 +269,7 @@ Public Class FrmJ500
             If kamoku_flg = 1 Then
                 intI = fnKamokuInsert(cnUpdate, tran, strMKamoku, NCK(dr("KAMOKU_NAME").ToString, ""))
             ElseIf dr("KAMOKU_HOJYO").ToString = "1" Then
-                '補助科目あり（1 は補助科目なし）
+                '補助科目あり（1 は補助科目を持つ親科目）
                 intI = commonApp.fnApp_Hojyoselect(strMKamoku, tbHojyo)
                 If intI = 1 Then intI = 0
                 For i = 0 To tbHojyo.Rows.Count - 1
@@ -278,7 +291,7 @@ Public Class FrmJ500
 
     ''' <summary>
     ''' REP_02 を作り直し、Idx 0 は印刷、それ以外はプレビュー。0: 正常、-1: エラー、
-    ''' 1: 開始月が終了月より後、2: 枝番の会員情報なし。
+    ''' 1: 開始月が終了月より後、2: 枝番の会員情報なし、3: 印字対象データなし。
     ''' </summary>
     Function fnReportControl(ByVal Idx As Integer) As Integer
         Dim rep As New Rep_02
@@ -304,6 +317,7 @@ Public Class FrmJ500
         intI = fnReportDataDelete()
         If intI <> 0 Then Return -1
 
+        If commonApp.fnApp_GetZeikubunInfo(tbZeikubun) = -1 Then Return -1
         serialNo = 1
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\aoiro6_h.mdb"
         cn.Open()
@@ -316,6 +330,7 @@ Public Class FrmJ500
         End If
         tran.Commit()
         cn.Close()
+        If serialNo = 1 Then Return 3
 
         If Idx = 0 Then
             rep.Run(False)
@@ -355,6 +370,8 @@ Public Class FrmJ500
             MessageBox.Show("会員情報がありません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtSNo.SelectAll()
             txtSNo.Focus()
+        ElseIf intI = 3 Then
+            MessageBox.Show("印字対象データはありません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
     End Sub

@@ -45,8 +45,6 @@ Public Class frmJI00
         End Try
         If cn.State = ConnectionState.Open Then cn.Close()
 
-        If lstKamoku.Items.Count > 0 Then lstKamoku.SelectedIndex = 0
-
     End Sub
 
     ''' <summary>
@@ -472,11 +470,16 @@ Public Class frmJI00
     End Sub
 
     ''' <summary>
-    ''' チェックの後、帳票を作る（Idx 0: 印刷、1: プレビュー）。範囲の誤りはここで知らせる。
+    ''' チェックの後、帳票を作る（Idx 0: 印刷、1: プレビュー）。範囲と勘定科目の誤りはここで知らせる。
     ''' </summary>
     Sub sbReport(ByVal Idx As Integer)
 
         If commonApp.fnAppChkTukiSNo(txtTuki, txtTuki2, txtSNo) = False Then Exit Sub
+        If lstKamoku.Items.Count > 0 And lstKamoku.SelectedIndex < 0 Then
+            MessageBox.Show("勘定科目が指定されていません。", "青色会計ソフトVer6.0", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            lstKamoku.Focus()
+            Exit Sub
+        End If
 
         Cursor = Cursors.WaitCursor
         If fnReportControl(Idx) = 1 Then
