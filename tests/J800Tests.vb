@@ -124,7 +124,8 @@ Public Class J800Tests
 
                 CType(Field(frm, "chkHojyo"), CheckBox).Checked = True
                 CType(Field(frm, "cmbTaisyouNen"), ComboBox).SelectedIndex = 1
-                Preview(frm, "cmdPrev")
+                Dim pages = Preview(frm, "cmdPrev")
+                Assert.Contains("2025年分", Texts(pages(0)))
                 Assert.Equal("店頭売上,15000,,,,,,15000,15000,2", Rows()(0))
                 Assert.Equal("概算利益,,,,,,,,15000,5", Rows().Last())
                 frm.Dispose()

@@ -147,7 +147,7 @@ Public Class JK00Tests
                 Assert.DoesNotContain("田中三郎", t)
 
                 CType(Field(frm, "cmbTaisyouNen"), ComboBox).SelectedIndex = 1
-                Preview(frm, "cmdPrev")
+                Assert.Contains("2025", Texts(Preview(frm, "cmdPrev")))
                 Assert.Equal({"山田一郎,101号室,80000,0,100000,0",
                               "鈴木花子,102号室,0,0,160000,0",
                               ",,80000,0,260000,1"}, Rows092())
@@ -156,13 +156,13 @@ Public Class JK00Tests
     End Sub
 
     <Fact>
-    Public Sub 次年は翌年の仕訳だけを書き仕訳が無ければ印字対象なしと出す()
+    Public Sub 次年は翌年の仕訳だけを翌年の見出しで書き_仕訳が無ければ印字対象なしと出し_空の補助科目の次も見る()
         AddBooks()
         OnUiThread(
             Sub()
                 Dim frm = OpenForm()
                 CType(Field(frm, "cmbTaisyouNen"), ComboBox).SelectedIndex = 1
-                Preview(frm, "cmdPrev")
+                Assert.Contains("2025", Texts(Preview(frm, "cmdPrev")))
                 Assert.Equal({"山田一郎,1,25,アパートＡ,1月分,普通預金,80000,1"}, Rows09())
 
                 Exec("DELETE FROM DAT_SIWAKE")
@@ -172,6 +172,16 @@ Public Class JK00Tests
                     Assert.Equal({"印字対象データはありません。"}, Messages(Sub() pages = Preview(frm, "cmdPrev")))
                     Assert.Null(pages)
                     Assert.Empty(Rows09())
+                Next
+
+                '最初の家賃の補助科目（アパートＡ）が空でも、次の補助科目の貸付先は出る
+                Kamoku(5502, "アパートＢ", 1, 0)
+                Exec("INSERT INTO MST_AITESAKI (KAIINN_NO,KAIINN_SNO,KAMOKU_CD,AITESAKI_CD,AITESAKI_NAME,KAMOKU_KISYUZAN,BIKOU) VALUES (123,1,5502,9,'佐藤四郎',0,'201号室')")
+                Siwake(20250125, 1200, 5502, 50000, "1月分家賃", 9)
+                For Each opt In {"optKasituke", "optTukibetu"}
+                    Choose(frm, opt)
+                    Assert.Empty(Messages(Sub() Preview(frm, "cmdPrev")))
+                    Assert.Equal({"佐藤四郎,1,25,アパートＢ,1月分,普通預金,50000,1"}, Rows09())
                 Next
                 frm.Dispose()
             End Sub)

@@ -115,7 +115,7 @@ Public Class Rep_05
         Dim myCommand As OleDbCommand
 
         sSql = "select * from REP_05 order by sylal_No"
-        lblNengou.Text = objKaiinn.Nen & "年分"
+        lblNengou.Text = objKaiinn.Nen + frmJ800.cmbTaisyouNen.SelectedIndex & "年分"
 
         lblSyougou.Text = objKaiinn.Syougou
 

@@ -176,7 +176,7 @@ Public Class Rep_09
         Me.txtNENGOU.DataField = "NENGOU"
         Me.txtNYUUKIN.DataField = "NYUUKIN"
         Me.txtAiteKamokuName.DataField = "AITE_NAME"
-        txtKisyubi.Text = objKaiinn.Nen
+        txtKisyubi.Text = frmJK00.spubYear
 
 
         '       ＳＱＬ文の設定

@@ -39,7 +39,7 @@ Public Class Rep_092
         txtHOSYOUKIN.DataField = "HOSYOUKIN"
         txtKFlg.DataField = "KFLG"
 
-        txtKisyubi.Text = commonApp.objKaiinn.Nen
+        txtKisyubi.Text = frmJK00.spubYear
 
         Dim dr As OleDbDataReader
         Dim cmd As OleDbCommand

@@ -521,15 +521,6 @@ Public Class frmJK00
 
                 Next
 
-                ' wlr counts rows over every sub-account handled so far, so 0 means none has
-                ' produced a row yet. The method then returns 1 at once and does not visit the
-                ' remaining sub-accounts.
-                If wlr = 0 Then
-                    'データベースを閉じる
-                    If kycn.State = ConnectionState.Open Then kycn.Close()
-                    Return 1
-                End If
-
             ElseIf optTukibetu.Checked Then
 
                 If kycn.State = ConnectionState.Open Then kycn.Close()
@@ -571,13 +562,6 @@ Public Class frmJK00
                     wlr = wlr + 1
 
                 Loop
-
-                ' Same early return as the tenant layout when no row has been staged.
-                If wlr = 0 Then
-                    'データベースを閉じる
-                    If kycn.State = ConnectionState.Open Then kycn.Close()
-                    Return 1
-                End If
 
             Else
 
@@ -663,17 +647,18 @@ Public Class frmJK00
                     End If
                 Next
 
-                ' Same early return; tenants skipped by the existence test do not count.
-                If wlr = 0 Then
-                    'データベースを閉じる
-                    If kycn.State = ConnectionState.Open Then kycn.Close()
-                    Return 1
-                End If
-
 
             End If
 
         Next
+
+        ' wlr counts rows over every sub-account, so 0 means none produced a row (tenants skipped
+        ' by the existence test do not count).
+        If wlr = 0 Then
+            'データベースを閉じる
+            If kycn.State = ConnectionState.Open Then kycn.Close()
+            Return 1
+        End If
 
         ' The total row is written after all tenant rows, so its SYLAL_NO is one past the last.
         ' Its sums cover only tenants that were actually written.

@@ -102,9 +102,9 @@ Namespace GrapeCity.ActiveReports.Document.Section
             Using f As New Font(family, If(size > 0, size, 10) * dpi / 72, If(bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel)
                 Dim r As New RectangleF(t.Left * dpi, t.Top * dpi, t.Width * dpi, t.Height * dpi)
                 Dim lh As Single = f.GetHeight(g)
-                ' 1行しか入らない枠は折り返さずにその行に描き、枠の端で切る。
+                ' 1行しか入らない枠（1.5行に満たない高さ）は折り返さずにその行に描き、枠の端で切る。
                 ' 1行より低い枠は、縦の揃えを保ったまま1行の高さに広げる（文字が切れないように）
-                If r.Height < 2 * lh Then sf.FormatFlags = StringFormatFlags.NoWrap
+                If r.Height < 1.5 * lh Then sf.FormatFlags = StringFormatFlags.NoWrap
                 If r.Height < lh Then
                     If sf.LineAlignment = StringAlignment.Far Then r.Y -= lh - r.Height
                     If sf.LineAlignment = StringAlignment.Center Then r.Y -= (lh - r.Height) / 2
