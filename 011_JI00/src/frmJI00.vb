@@ -424,8 +424,8 @@ Public Class frmJI00
         commonApp.fnAppChkTextBox(txtSNo, e, 1, 0)
     End Sub
 
-    Private Sub txtSNo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtSNo.MouseDown
-        txtSNo.SelectAll()
+    Private Sub txtSNo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtSNo.MouseDown, txtTuki.MouseDown, txtTuki2.MouseDown
+        CType(sender, TextBox).SelectAll()
     End Sub
 
     Private Sub txtSNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSNo.Validating
@@ -437,28 +437,15 @@ Public Class frmJI00
         commonApp.fnAppChkTextBox(txtTuki, e, 2, 0)
     End Sub
 
-    Private Sub txtTuki_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTuki.MouseDown
-        txtTuki.SelectAll()
-    End Sub
-
-    Private Sub txtTuki_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTuki.Validating
-        If txtTuki.Text <> "" Then
-            txtTuki.Text = Format(CInt(txtTuki.Text), "00")
+    Private Sub txtTuki_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTuki.Validating, txtTuki2.Validating
+        '月を２桁にする（"4" は "04"）
+        If CType(sender, TextBox).Text <> "" Then
+            CType(sender, TextBox).Text = Format(CInt(CType(sender, TextBox).Text), "00")
         End If
     End Sub
 
     Private Sub txtTuki2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTuki2.KeyPress
         commonApp.fnAppChkTextBox(txtTuki2, e, 2, 0)
-    End Sub
-
-    Private Sub txtTuki2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtTuki2.MouseDown
-        txtTuki2.SelectAll()
-    End Sub
-
-    Private Sub txtTuki2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTuki2.Validating
-        If txtTuki2.Text <> "" Then
-            txtTuki2.Text = Format(CInt(txtTuki2.Text), "00")
-        End If
     End Sub
 
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
