@@ -145,6 +145,7 @@ Public Class J300FurikaeTests
                            End Sub,
                            Sub(f)
                                Assert.Equal("frmTekiyou", f.Name)
+                               Assert.Equal({""}, CType(Field(f, "lstZeikubun"), ListBox).Items.Cast(Of String))   '会員の区分（0）の税区分だけ
                                CType(Field(f, "lstAitesaki"), ListBox).SelectedIndex = 1
                                CType(Field(f, "cmdOK"), Button).PerformClick()
                            End Sub)
@@ -182,6 +183,10 @@ Public Class J300FurikaeTests
                 CType(Field(frm, "TabControl1"), TabControl).SelectedIndex = 0
                 Dim nik = CType(Field(frm, "sprdNikkei"), FpSpread)
                 nik.Sheets(0).Cells(1, 0).Value = 5000D
+                '摘要欄を 2 度クリックしてもカーソルが移るだけで編集は始まらない
+                Dim g = CType(nik.Controls(0), DataGridView), r = g.GetCellDisplayRectangle(4, 1, False)
+                For i = 1 To 2 : Raise(g, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)) : Next
+                Assert.Equal((1, 4, False), (g.CurrentCell.RowIndex, g.CurrentCell.ColumnIndex, g.IsCurrentCellInEditMode))
                 WithDialog(Sub() Raise(nik.Controls(0), "OnCellMouseClick", New DataGridViewCellMouseEventArgs(4, 1, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))),
                            Sub(f)
                                CType(Field(f, "lstAitesaki"), ListBox).SelectedIndex = 1

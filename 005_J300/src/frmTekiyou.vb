@@ -55,13 +55,15 @@ Public Class frmTekiyou
         End If
         lstAitesaki.Enabled = (lstAitesaki.Items.Count > 1)
 
-        '税区分：会員の税区分マスタ（先頭は「なし」）。消費税の対象でなければ選べない
+        '税区分：会員の税区分マスタのうち会員の区分の分（先頭は「なし」）。消費税の対象でなければ選べない
         lstZeikubun.Items.Add("")
         colZeiCd.Add("")
         If commonApp.fnApp_GetZeikubunInfo(tbZeikubun) = 0 Then
             For Each dr As DataRow In tbZeikubun.Rows
-                colZeiCd.Add(common.NCK(dr("ZEI_KUBUN_CD").ToString, "0"))
-                lstZeikubun.Items.Add(common.NCK(dr("ZEI_KUBUN").ToString, ""))
+                If common.NCK(dr("KAIINN_ZEIKUBUN").ToString, "0") = CStr(commonApp.objKaiinn.Zeikubun) Then
+                    colZeiCd.Add(common.NCK(dr("ZEI_KUBUN_CD").ToString, "0"))
+                    lstZeikubun.Items.Add(common.NCK(dr("ZEI_KUBUN").ToString, ""))
+                End If
             Next
         End If
         If objFurikae.税区分コード <> 0 Then

@@ -396,7 +396,6 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly objSpread As FpSpread
         'コードによる移動や作り直しの間は LeaveCell を起こさず、シートのアクティブセルも変えない
         Friend blnNoEvent As Boolean
-        Private blnRightButton As Boolean
 
         Friend Sub New(ByVal spread As FpSpread)
             objSpread = spread
@@ -425,16 +424,10 @@ Namespace FarPoint.Win.Spread
             objSpread.fnSyncActiveCell()
         End Sub
 
-        'Mono のグリッドは今のセルをクリックすると（右ボタンでも）編集を始めるので、右ボタンでは始めない
-        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-            blnRightButton = (e.Button = MouseButtons.Right)
-            MyBase.OnMouseDown(e)
-            blnRightButton = False
-        End Sub
-
+        'Mono のグリッドは今のセルをクリックすると編集を始めるので、クリックはカーソルを移すだけにする（編集は打鍵か F2 で始まる）
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             If Not objSpread.fnBeforeMove(CurrentCellAddress.Y, CurrentCellAddress.X, rowIndex, columnIndex) Then Return False
-            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick AndAlso Not blnRightButton)
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, False)
         End Function
 
         Friend Sub fnMoveTo(ByVal columnIndex As Integer, ByVal rowIndex As Integer)
