@@ -211,11 +211,19 @@ Public Class JI00Tests
                     Assert.Equal({c.Item2}, Messages(Sub() CType(Field(frm, "cmdPrint"), Button).PerformClick()))
                 Next
 
-                '相手先のある科目が一覧に出ても、初めは選ばれていない
+                '枝番を変えると一覧が読み直され、相手先のある科目が出ても、初めは選ばれていない
                 Aite(1400, 1, "甲商事", 0)
-                Raise(Field(frm, "txtSNo"), "OnValidating", New ComponentModel.CancelEventArgs())
-                Assert.Equal(-1, CType(Field(frm, "lstKamoku"), ListBox).SelectedIndex)
+                Dim lst = CType(Field(frm, "lstKamoku"), ListBox)
+                For Each sno In {"2", "1"}
+                    SetText(frm, "txtSNo", sno)
+                    Raise(Field(frm, "txtSNo"), "OnValidating", New ComponentModel.CancelEventArgs())
+                Next
+                Assert.Equal(-1, lst.SelectedIndex)
                 Assert.Equal({"勘定科目が指定されていません。"}, Messages(Sub() CType(Field(frm, "cmdPrev"), Button).PerformClick()))
+                '枝番を変えずに離れても、選んだ科目は残る
+                lst.SelectedIndex = 0
+                Raise(Field(frm, "txtSNo"), "OnValidating", New ComponentModel.CancelEventArgs())
+                Assert.Equal(0, lst.SelectedIndex)
                 frm.Dispose()
             End Sub)
         Assert.Equal(before, printed())

@@ -158,11 +158,13 @@ Public Class JK00Tests
     <Fact>
     Public Sub 次年は翌年の仕訳だけを翌年の見出しで書き_仕訳が無ければ印字対象なしと出し_空の補助科目の次も見る()
         AddBooks()
+        Siwake(20240320, 3500, 1100, 30000, "", 1)
         OnUiThread(
             Sub()
                 Dim frm = OpenForm()
                 CType(Field(frm, "cmbTaisyouNen"), ComboBox).SelectedIndex = 1
-                Assert.Contains("2025", Texts(Preview(frm, "cmdPrev")))
+                '山田の保証金の期首残高は 100,000 から 2024年に返した 30,000 を引いて繰り越す
+                Assert.Equal({"2025", "70,000"}, Texts(Preview(frm, "cmdPrev")).Intersect({"2025", "70,000", "100,000"}))
                 Assert.Equal({"山田一郎,1,25,アパートＡ,1月分,普通預金,80000,1"}, Rows09())
 
                 Exec("DELETE FROM DAT_SIWAKE")

@@ -7,6 +7,8 @@ Imports System.Globalization
 ''' </summary>
 Public Class frmJI00
 
+    Dim strKamokuSno As String                          'lstKamoku を設定した枝番
+
     ''' <summary>
     ''' 相手先の登録がある勘定科目を lstKamoku に「科目コード:科目名」で設定する。
     ''' </summary>
@@ -17,6 +19,7 @@ Public Class frmJI00
         Dim dr As OleDbDataReader
         Dim sql As String
 
+        strKamokuSno = sno
         lstKamoku.Items.Clear()
 
         sql = ""
@@ -429,8 +432,8 @@ Public Class frmJI00
     End Sub
 
     Private Sub txtSNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSNo.Validating
-        '枝番の勘定科目に入れ替える
-        fnSetKamoku(txtSNo.Text)
+        '枝番が変わったときだけ、枝番の勘定科目に入れ替える（選んだ勘定科目を残す）
+        If txtSNo.Text <> strKamokuSno Then fnSetKamoku(txtSNo.Text)
     End Sub
 
     Private Sub txtTuki_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTuki.KeyPress

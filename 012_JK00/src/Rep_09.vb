@@ -128,6 +128,14 @@ Public Class Rep_09
 
         '    ' 相手先科目期首残高を取得する
         ret = fnGetAitesakiKisyuzan(KamokuCD, lblAitesakiCD.Text, KISYUZAN)
+        '次年は、会員の年の保証金の動きを期首残高に繰り越す
+        If frmJK00.cmbTaisyouNen.SelectedIndex = 1 Then
+            ret = commonApp.fnAPP_ZenKei3("35", frmJK00.spubYear - 1, 12, lblAitesakiCD.Text, HosZenSekisyaku, HosZenSekisyou, 0, 1)
+            If ret <> 0 Then
+                Exit Sub
+            End If
+            KISYUZAN = KISYUZAN + HosZenSekisyou - HosZenSekisyaku
+        End If
 
         ' "#,##0" adds thousands separators and no decimals, so 1234567 prints as "1,234,567".
         lblTintaiKei.Text = Format(ZenKingaku, "#,##0")
