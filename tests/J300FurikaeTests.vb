@@ -171,7 +171,7 @@ Public Class J300FurikaeTests
     End Sub
 
     <Fact>
-    Public Sub 読み込んだ相手先付きの伝票は行を打って保存しても残り_日計表の行にも右クリックで相手先が付き_保存のあと日を選び直せる()
+    Public Sub 読み込んだ相手先付きの伝票は行を打っても_その科目コードを通っても_保存しても残り_日計表の行にも右クリックで相手先が付き_保存のあと日を選び直せる()
         Setup()
         Exec("INSERT INTO MST_KAMOKU (KAIINN_NO, KAIINN_SNO, MKAMOKU_CD, KAMOKU_CD, HOJYO_CD, KAMOKU_NAME, KAMOKU_ZAN, KAMOKU_HOJYO, KAMOKU_INPGNO, KAMOKU_YOBI5) VALUES (123, 1, 2100, 21, 0, '借入金', 1, 0, 0, 0)")
         Exec("INSERT INTO DAT_SIWAKE (KAIINN_NO, KAIINN_SNO, DENPYO_DATE, DENPYO_SYL, KARI_MKAMOKU_CD, KASI_MKAMOKU_CD, DENPYO_KINGAKU, DENPYO_TEKIYOU, AITESAKI_CD) VALUES (123, 1, 20240415, 1, 2100, 1300, 15000, '振込', 1)")
@@ -179,6 +179,13 @@ Public Class J300FurikaeTests
             Sub()
                 Dim frm = Confirm()
                 Dim texts = Messages(Sub() Slip(frm, 1, "1000", "32", "11"))
+                '打ち直した科目コードの行（行1）のあとで読み込んだ行の科目コードを通っても、その相手先は消えない
+                texts.AddRange(Messages(Sub()
+                                            MoveTo(frm, 0, 3)
+                                            MoveTo(frm, 0, 5)
+                                            MoveTo(frm, 1, 0)
+                                        End Sub))
+                Assert.Equal("1", Sheet(frm).Cells(0, 10).Value)
                 '日計表の普通預金の行（出金欄の先頭、行1）の摘要欄を右クリックして相手先を選ぶ
                 CType(Field(frm, "TabControl1"), TabControl).SelectedIndex = 0
                 Dim nik = CType(Field(frm, "sprdNikkei"), FpSpread)

@@ -104,7 +104,7 @@ Public Class J300Tests
     End Sub
 
     <Fact>
-    Public Sub 枝番の空欄と2月30日は断られ_確定の前後で使えるコントロールが切り替わる()
+    Public Sub 枝番の空欄と2月30日と長い数字の月日は断られ_確定の前後で使えるコントロールが切り替わる()
         Seed()
         OnUiThread(
             Sub()
@@ -118,6 +118,10 @@ Public Class J300Tests
                 Assert.Equal({"枝番が入力されていません。"}, Messages(Sub() Field(frm, "cmdConf").PerformClick()))
                 Field(frm, "txtSNo").Text = "1"
                 Field(frm, "txtDenpyouTukihi").Text = "2/30"
+                Assert.Equal({"伝票月日が不正です。"}, Messages(Sub() Field(frm, "cmdConf").PerformClick()))
+                '長い数字はそのまま残り、確定で断られる
+                Field(frm, "txtDenpyouTukihi").Text = "12345678901"
+                Raise(Field(frm, "txtDenpyouTukihi"), "OnValidating", New System.ComponentModel.CancelEventArgs())
                 Assert.Equal({"伝票月日が不正です。"}, Messages(Sub() Field(frm, "cmdConf").PerformClick()))
                 Assert.Equal("1111100000000001", state())
                 Field(frm, "txtDenpyouTukihi").Text = "0415"

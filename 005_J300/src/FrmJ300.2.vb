@@ -78,7 +78,7 @@ Partial Public Class FrmJ300
                 sprdFuri.Cells(e.Row, e.Column + 1).Value = ""
             End If
 
-            If gChangeKamokuCodeF = 1 Then
+            If gChangeKamokuCodeF = 1 And e.Row = gChangeKamokuCodeRow Then
                 '2019/10/21 流用時の動き
                 Dim iRetCheckSyuusi As Integer = KamokuCheck.fnchkSyuusiKamoku(commonApp.objKaiinn.KaiinnNo, commonApp.objKaiinn.KaiinnSno, tCheck)
                 Dim iRetCheckAiteAri As Integer = KamokuCheck.fnchkAiteAriKamoku(commonApp.objKaiinn.KaiinnNo, commonApp.objKaiinn.KaiinnSno, tCheck)
@@ -94,7 +94,7 @@ Partial Public Class FrmJ300
                     sprdFuri.Cells(e.Row, 12).Value = "" '仮払・仮受区分
                     sprdFuri.Cells(e.Row, 13).Value = "" '傾斜区分
                     ' The flag is cleared only when fields were actually cleared. Otherwise it
-                    ' stays 1 for the next code cell.
+                    ' stays 1 for the row's next code cell.
                     gChangeKamokuCodeF = 0
                 End If
 
@@ -128,6 +128,7 @@ conti:
                     ' 前月より貼り付け (DXX_新仕訳画面)で貼り付けしないものは、摘要選択画面起動
                     frmTekiyou = New frmTekiyou
                     frmTekiyou.ShowDialog()
+                    frmTekiyou.Dispose()
                 End If
                 '2017/01/18 仕訳 摘要が空白の場合、摘要選択画面を起動する
             End If
@@ -243,14 +244,14 @@ conti:
 
             '/が指定されていない時は設定
             If InStr(1, txtDenpyouTukihi.Text, "/") = 0 Then
-                If IsNumeric(txtDenpyouTukihi.Text) Then
+                If IsNumeric(txtDenpyouTukihi.Text) And Len(Trim(txtDenpyouTukihi.Text)) <= 4 Then
                     ' Digits without a slash are padded to four. For example, "415" becomes
                     ' "0415", then year/04/15.
                     sDenpyouTukihi = Format(CInt(txtDenpyouTukihi.Text), "0000")
                     sDenpyouTukihi = sYear & "/" & Strings.Left(sDenpyouTukihi, 2) & "/" & Strings.Right(sDenpyouTukihi, 2)
                 Else
-                    ' Non-numeric text without a slash fails IsDate, so the typed text is left
-                    ' unchanged.
+                    ' Non-numeric text, or more than four digits, without a slash fails IsDate, so
+                    ' the typed text is left unchanged.
                     sDenpyouTukihi = ""
                 End If
             Else

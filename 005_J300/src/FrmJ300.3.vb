@@ -148,7 +148,7 @@ Partial Public Class FrmJ300
         If sTukihi = "" Then Return ""
         sDate = commonApp.fnApp_ConvNen(objKaiinn.Kisyunbi, lblNen.Text, sTukihi)
         If InStr(1, sTukihi, "/") = 0 Then
-            If Not IsNumeric(sTukihi) Then Return ""
+            If Not IsNumeric(sTukihi) Or Len(sTukihi) > 4 Then Return ""
             sDate = sDate & "/" & Strings.Left(Format(CInt(sTukihi), "0000"), 2) & "/" & Strings.Right(Format(CInt(sTukihi), "0000"), 2)
         Else
             sDate = sDate & "/" & sTukihi

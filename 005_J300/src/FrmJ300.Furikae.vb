@@ -49,6 +49,7 @@ Partial Public Class FrmJ300
         sprdFurikae.Sheets(0).Cells(e.Row, 14).Value = -1
         If e.Column = 3 Or e.Column = 5 Then
             gChangeKamokuCodeF = 1
+            gChangeKamokuCodeRow = e.Row
         Else
             gChangeKamokuCodeF = 0
         End If
@@ -100,6 +101,7 @@ Partial Public Class FrmJ300
         frmTekiyou = New frmTekiyou
         frmTekiyou.bNikkei = bNikkei
         frmTekiyou.ShowDialog()
+        frmTekiyou.Dispose()
     End Sub
 #End Region
 

@@ -1,10 +1,11 @@
-#Region ".NET 用名前空間のインポート"
+﻿#Region ".NET 用名前空間のインポート"
 Imports System.Data
 #End Region
 Partial Public Class FrmJ300
     Inherits System.Windows.Forms.Form
 
     Public gChangeKamokuCodeF As Integer
+    Public gChangeKamokuCodeRow As Integer    '科目コードを打ち直した行
     Dim glInpRow As Integer
     Dim glOutRow As Integer
 #Region "日計表のデータセットエラーチェック"
@@ -157,9 +158,9 @@ Partial Public Class FrmJ300
                 sheetView.Cells(iRow, 6).Value = ""
             End If
 
-            ' The flag is reset after the first row whose column 10 or 11 is set. Only that row
-            ' loses its counterparty and tax data.
-            If gChangeKamokuCodeF = 1 Then '科目コード変更の場合
+            ' Only the row whose code was changed (gChangeKamokuCodeRow) loses its counterparty and
+            ' tax data, and the flag is reset then.
+            If gChangeKamokuCodeF = 1 And iRow = gChangeKamokuCodeRow Then '科目コード変更の場合
                 If common.NCK(sheetView.Cells(iRow, 10).Value, "0") <> "0" Or _
                    common.NCK(sheetView.Cells(iRow, 11).Value, "0") <> "0" Then
 
