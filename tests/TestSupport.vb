@@ -153,13 +153,16 @@ Public Module TestSupport
         Application.DoEvents()
     End Sub
 
-    'ボタンを押し、開いたプレビューのページを取って閉じる（開かなければ Nothing）
+    'ボタンを押し、開いたプレビューのページを取って閉じる（開かなければ Nothing）。大きさを変えたフォームにビューアが収まることも確かめる
     Public Function Preview(frm As Form, button As String) As List(Of Page)
         Dim pages As List(Of Page) = Nothing
         WhileOpen(Sub() CType(Field(frm, button), Button).PerformClick(),
                   Sub(f)
                       If f.GetType().Name = "FrmPreview" Then
                           pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
+                          'フォームの大きさを変えると、ビューアはその表示領域に収まる
+                          f.Size = New Size(900, 600)
+                          Assert.True(f.ClientRectangle.Contains(CType(Field(f, "ARViewer1"), Control).Bounds))
                           f.Close()
                       End If
                   End Sub)

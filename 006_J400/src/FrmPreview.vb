@@ -15,13 +15,13 @@ Public Class FrmPreview
     '***************************************************************************
     Private Sub FrmPreview_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         'リサイズ時にプレビュー画面もリサイズ
-        If (Me.Height - 70) >= 0 Then
-            ' The viewer follows the form's outer size minus fixed margins, e.g. a 600-high form
-            ' gives a 574-high viewer.
-            ARViewer1.Height = Me.Height - 26
+        If (Me.ClientSize.Height - 9) >= 0 Then
+            ' The viewer fills the client area less the designer's margins (3 above and 6 below, 5
+            ' left and 4 right), e.g. a 600-high client area gives a 591-high viewer.
+            ARViewer1.Height = Me.ClientSize.Height - 9
         End If
-        If (Me.Width - 23) >= 0 Then
-            ARViewer1.Width = Me.Width - 7
+        If (Me.ClientSize.Width - 9) >= 0 Then
+            ARViewer1.Width = Me.ClientSize.Width - 9
         End If
     End Sub
 
