@@ -415,6 +415,7 @@ Module commonApp
             tbAitesali = ds.Tables("相手先")
 
             If tbAitesali.Rows.Count = 0 Then
+                cnDB.Close()
                 Return 1
             End If
 
