@@ -128,7 +128,7 @@ Public Class JK00Tests
     End Sub
 
     <Fact>
-    Public Sub 内訳は貸付先ごとの年額と合計を書き次年は前年の保証金を繰り越す()
+    Public Sub 内訳は貸付先ごとの年額と合計を書き次年は前年の保証金を繰り越し_書けなければ出力しない()
         AddBooks()
         OnUiThread(
             Sub()
@@ -151,6 +151,17 @@ Public Class JK00Tests
                 Assert.Equal({"山田一郎,101号室,80000,0,100000,0",
                               "鈴木花子,102号室,0,0,160000,0",
                               ",,80000,0,260000,1"}, Rows092())
+
+                '合計行が書けなければ、書いた関数のメッセージだけが出て何も出力されず、次の出力は妨げない
+                Exec("CREATE TRIGGER ng BEFORE INSERT ON REP_092 WHEN NEW.KFLG = 1 BEGIN SELECT RAISE(ABORT, '合計行を書けません'); END")
+                Dim pages2 As List(Of Page) = Nothing
+                Dim said = Messages(Sub() pages2 = Preview(frm, "cmdPrev"))
+                Assert.Single(said)
+                Assert.Contains("合計行を書けません", said(0))
+                Assert.Null(pages2)
+                Assert.Empty(Rows092())
+                Exec("DROP TRIGGER ng")
+                Assert.NotNull(Preview(frm, "cmdPrev"))
                 frm.Dispose()
             End Sub)
     End Sub

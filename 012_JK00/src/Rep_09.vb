@@ -57,6 +57,8 @@ Public Class Rep_09
             If reader.Read = False Then
                 Kisyuzan = 0
                 fnGetAitesakiKisyuzan = 1
+                reader.Close()
+                cn.Close()
                 Exit Function
             Else
                 Kisyuzan = NCK(reader("KAMOKU_KISYUZAN").ToString, "0")
@@ -72,6 +74,8 @@ Public Class Rep_09
             fnGetAitesakiKisyuzan = -1
             Exit Function
         End Try
+        reader.Close()
+        cn.Close()
 
         fnGetAitesakiKisyuzan = 0
 
@@ -79,8 +83,12 @@ Public Class Rep_09
 
     Private Sub GroupFooter1_Format(sender As Object, e As EventArgs) Handles GroupFooter1.Format
 
-        ' The tenant code comes from the last detail row formatted in this group. An empty code
-        ' leaves the total labels untouched.
+        ' The tenant code comes from the last detail row formatted in this group. The total labels
+        ' are emptied first, so an empty code leaves them blank, not showing the previous group's.
+        lblTintaiKei.Text = ""
+        lblReikinKei.Text = ""
+        lblHosyouKei.Text = ""
+        lblHosyouzan.Text = ""
         If lblAitesakiCD.Text = "" Then
             Exit Sub
         End If
@@ -98,7 +106,7 @@ Public Class Rep_09
         Dim KamokuCD As String
         Dim ret As Integer
 
-        ' Any non-zero result ends the footer before any total label is written.
+        ' Any non-zero result ends the footer with the total labels left blank.
         ret = commonApp.fnAPP_ZenKei3("55", frmJK00.spubYear, 12, lblAitesakiCD.Text, KeiZenSekisyaku, KeiZenSekisyou, 0, 1)
         If ret <> 0 Then
             Exit Sub
@@ -218,6 +226,10 @@ Public Class Rep_09
             End If
             Exit Sub
         End Try
+    End Sub
+
+    Private Sub Rep_09_ReportEnd(sender As Object, e As EventArgs) Handles Me.ReportEnd
+        If cn.State = ConnectionState.Open Then cn.Close()
     End Sub
 
     Private Sub PageHeader_AfterPrint(sender As Object, e As EventArgs) Handles PageHeader.AfterPrint

@@ -2,6 +2,7 @@ Imports System.Data.OleDb
 
 Public Class Rep_092
     Private lpcnt As Integer
+    Dim cnn As New OleDbConnection
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' KFLG "1" marks the total row, and only that row shows the 計 label.
@@ -14,8 +15,6 @@ Public Class Rep_092
     End Sub
 
     Private Sub Rep_092_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-
-        Dim cnn As New OleDbConnection
 
         lpcnt = 1
 
@@ -67,6 +66,10 @@ Public Class Rep_092
             Exit Sub
         End Try
 
+    End Sub
+
+    Private Sub Rep_092_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If cnn.State = ConnectionState.Open Then cnn.Close()
     End Sub
 
     Private Sub PageHeader_AfterPrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.AfterPrint

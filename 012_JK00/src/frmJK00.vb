@@ -584,18 +584,21 @@ Public Class frmJK00
                     ' 55 and 56.
                     li_Ret = fnAPP_ZenKei3("55", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
                     If li_Ret <> 0 Then
+                        If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
                     End If
                     tintai_db = zenki_Kari - zenki_Syakkan
 
                     li_Ret = fnAPP_ZenKei3("56", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
                     If li_Ret <> 0 Then
+                        If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
                     End If
                     reikin_db = zenki_Kari - zenki_Syakkan
 
                     li_Ret = fnAPP_ZenKei3("35", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
                     If li_Ret <> 0 Then
+                        If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
                     End If
 
@@ -605,6 +608,7 @@ Public Class frmJK00
                     If cmbTaisyouNen.SelectedIndex = 1 Then
                         li_Ret = fnAPP_ZenKei3("35", spubYear - 1, 12, AitesakiCD, toki_Kari, toki_Kasi, 0, 1)
                         If li_Ret <> 0 Then
+                            If kycn.State = ConnectionState.Open Then kycn.Close()
                             Return -1
                         End If
                         ' Both fnAPP_ZenKei3 calls fill the same two output positions: the sixth
@@ -666,6 +670,7 @@ Public Class frmJK00
             'DATABASEに書き込み
             li_Ret = fnInsTotal(cn, tran, wlr, soukei_tintai_kei, soukei_reikin_kei, soukei_hosyou_kei)
             If li_Ret <> 0 Then
+                If kycn.State = ConnectionState.Open Then kycn.Close()
                 Return -1
             End If
         End If
@@ -742,7 +747,8 @@ Public Class frmJK00
         'レポート用データの作成
         li_Ret = fnReportDataInsert(cn, tran)
         If li_Ret = -1 Then
-            tran.Rollback()
+            '書き込みの失敗は書いた関数がロールバック済み
+            If tran.Connection IsNot Nothing Then tran.Rollback()
             If cn.State = ConnectionState.Open Then cn.Close()
             Exit Sub
         End If
@@ -903,9 +909,9 @@ Public Class frmJK00
 
     Private Sub txtSNo_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtSNo.Validating
         If Trim(txtSNo.Text) <> "" Then
-            ' Drops leading zeros; e.g. "01" becomes "1". CInt throws on text that is not a
-            ' number.
-            txtSNo.Text = Format(CInt(txtSNo.Text), "0")
+            ' Drops leading zeros; e.g. "01" becomes "1". Text that is not a number is left as it
+            ' is, and no member is found for it.
+            If IsNumeric(txtSNo.Text) Then txtSNo.Text = Format(Val(txtSNo.Text), "0")
             '会員情報をセット
             Dim li_Ret As Integer
             li_Ret = fnApp_GetKaiinnInfo(objKaiinn.KaiinnNo, txtSNo.Text)

@@ -65,7 +65,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function BeginTransaction() As OleDbTransaction
-            Return New OleDbTransaction(cnSqlite.BeginTransaction())
+            Return New OleDbTransaction(cnSqlite.BeginTransaction(), Me)
         End Function
     End Class
 
