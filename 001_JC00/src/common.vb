@@ -44,7 +44,7 @@ L0:
             Return dat
         End If
 L0:
-        Exit Function
+        Return sts
     End Function
     ''' <summary>
     ''' Trims, doubles quotes and wraps for SQL: it's becomes 'it''s'; blank text gives NULL.
