@@ -263,6 +263,12 @@ Public Class frmJ800
             ' workSyuuryouBi is fnkei's start date and workdate3 its end date. These figures must
             ' be added to the accumulators below before lwZangaku1 is reused for sub-accounts.
             retCode = fnkei(taisyouNen, TaisyouIndex, workSyuuryouBi, workdate3, swKamokuCd, lwZangaku1, 1)
+            If retCode <> 0 Then
+                If cn1.State = ConnectionState.Open Then
+                    cn1.Close()
+                End If
+                Return -1
+            End If
 
             '以降の金額集計は本科目レベルで行う
             If (objKaiinn.Div = "0" And NCK(dr.Item("KAMOKU_CD").ToString(), "0") = "55") Or
