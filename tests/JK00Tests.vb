@@ -73,7 +73,7 @@ Public Class JK00Tests
     End Function
 
     <Fact>
-    Public Sub 貸付先別は貸付先ごとに入金と年間の合計を書きプレビューし印刷する()
+    Public Sub 貸付先別は貸付先ごとに入金と年間の合計を書きプレビューし印刷し_合計が求まらなければ空にする()
         AddBooks()
         OnUiThread(
             Sub()
@@ -98,6 +98,10 @@ Public Class JK00Tests
                 Dim before = PrintedCount()
                 Assert.Null(Preview(frm, "cmdPrint"))
                 Assert.Equal(before + pages.Count, PrintedCount())
+
+                '礼金の科目の無い会員では貸付先の合計が求まらず、合計欄は空のまま
+                Exec("DELETE FROM MST_KAMOKU WHERE MKAMOKU_CD = 5600")
+                Assert.DoesNotContain("Label10", Texts(Preview(frm, "cmdPrev")))
                 frm.Dispose()
             End Sub)
     End Sub
