@@ -1,4 +1,4 @@
-﻿#Region ".NET 用名前空間のインポート"
+#Region ".NET 用名前空間のインポート"
 Imports System.Data
 #End Region
 Partial Public Class FrmJ300
