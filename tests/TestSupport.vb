@@ -159,10 +159,11 @@ Public Module TestSupport
         WhileOpen(Sub() CType(Field(frm, button), Button).PerformClick(),
                   Sub(f)
                       If f.GetType().Name = "FrmPreview" Then
-                          pages = CType(Field(f, "ARViewer1"), Viewer).Document.Pages
+                          Dim viewer = CType(Field(f, "ARViewer1"), Viewer)
+                          pages = viewer.Document.Pages
                           'フォームの大きさを変えると、ビューアはその表示領域に収まる
                           f.Size = New Size(900, 600)
-                          Assert.True(f.ClientRectangle.Contains(CType(Field(f, "ARViewer1"), Control).Bounds))
+                          Assert.True(f.ClientRectangle.Contains(viewer.Bounds))
                           f.Close()
                       End If
                   End Sub)
