@@ -75,16 +75,14 @@ NCK_err:
     '  　====================================
     Public Function VC2(ByVal dat As String) As String
         On Error GoTo VC2_err
-        Dim ChkDat As String
-        ChkDat = dat
         ' Blank or whitespace-only input becomes the unquoted keyword NULL, not an empty string.
-        If "'" & Trim(ChkDat) & "'" = "''" Then
+        If "'" & Trim(dat) & "'" = "''" Then
             VC2 = "NULL"
             Exit Function
         Else
             ' Doubling quotes keeps the literal intact, so " O'Neil " becomes 'O''Neil' and the
             ' surrounding spaces are dropped.
-            VC2 = "'" & Replace(Trim(ChkDat), "'", "''") & "'"
+            VC2 = "'" & Replace(Trim(dat), "'", "''") & "'"
         End If
         Exit Function
         'エラー時の処理
