@@ -78,16 +78,15 @@ L0:
 
         'エラートラップ設定
         On Error GoTo L0
-        Dim w As String : w = dat
         Dim csh As String
         ' csh equals '' only when the trimmed text is empty, so blank or all-space input becomes
         ' unquoted NULL.
-        csh = "'" & Trim(w) & "'"
+        csh = "'" & Trim(dat) & "'"
         If csh = "''" Then
             VC2 = "NULL"
         Else
             ' Trims, then doubles single quotes, e.g. " O'Neil " becomes 'O''Neil'.
-            VC2 = "'" & Replace(Trim(w), "'", "''") & "'"
+            VC2 = "'" & Replace(Trim(dat), "'", "''") & "'"
         End If
 
         On Error GoTo 0
