@@ -172,11 +172,11 @@ Public Class frmMenuK
     ''' for pressed and 0 for released. sender is late-bound, which only compiles with Option Strict
     ''' Off.
     ''' </summary>
-    Private Sub cmdSiwake_MouseDown(sender As Object, e As MouseEventArgs) Handles cmdSiwake.MouseDown, cmdTukibetuSyuusi.MouseDown, cmdTaisyakuTaisyouhyou.MouseDown, cmdSonekiKeisansyo.MouseDown, cmdMotocyou.MouseDown, cmdGenkinSuitou.MouseDown, cmdBakup.MouseDown, cmdGenkinSuitou.MouseDown
+    Private Sub cmdSiwake_MouseDown(sender As Object, e As MouseEventArgs) Handles cmdSiwake.MouseDown, cmdTukibetuSyuusi.MouseDown, cmdTaisyakuTaisyouhyou.MouseDown, cmdSonekiKeisansyo.MouseDown, cmdMotocyou.MouseDown, cmdGenkinSuitou.MouseDown, cmdBakup.MouseDown
         sender.Image = Me.ImageList1.Images(3)
     End Sub
 
-    Private Sub cmdSiwake_MouseUp(sender As Object, e As MouseEventArgs) Handles cmdSiwake.MouseUp, cmdTukibetuSyuusi.MouseUp, cmdTaisyakuTaisyouhyou.MouseUp, cmdSonekiKeisansyo.MouseUp, cmdMotocyou.MouseUp, cmdGenkinSuitou.MouseUp, cmdBakup.MouseUp, cmdGenkinSuitou.MouseUp
+    Private Sub cmdSiwake_MouseUp(sender As Object, e As MouseEventArgs) Handles cmdSiwake.MouseUp, cmdTukibetuSyuusi.MouseUp, cmdTaisyakuTaisyouhyou.MouseUp, cmdSonekiKeisansyo.MouseUp, cmdMotocyou.MouseUp, cmdGenkinSuitou.MouseUp, cmdBakup.MouseUp
         sender.Image = Me.ImageList1.Images(0)
     End Sub
 
