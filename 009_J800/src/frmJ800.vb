@@ -165,7 +165,7 @@ Public Class frmJ800
         Dim nengou() As String = {"明治", "大正", "昭和", "平成"}
         Dim wadatebase As DateTime
         Dim gJpCalendar As New System.Globalization.JapaneseCalendar
-        Dim gBusinessDateTbl As DataTable = Nothing
+        Dim tbHojyo As DataTable = Nothing
 
         cn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\aoiro6_h.mdb"
         cn1.Open()
@@ -338,7 +338,7 @@ Public Class frmJ800
                     ' the sub-account table is empty, nothing is written for this account.
                     If dr.Item("KAMOKU_HOJYO").ToString() = "1" Then
                         '補助科目あり
-                        retCode = fnApp_Hojyoselect(swKamokuCd, gBusinessDateTbl)
+                        retCode = fnApp_Hojyoselect(swKamokuCd, tbHojyo)
                         If retCode <> 0 Then
                             If cn1.State = ConnectionState.Open Then
                                 cn1.Close()
@@ -346,8 +346,8 @@ Public Class frmJ800
                             Return -1
                         End If
 
-                        For I = 0 To gBusinessDateTbl.Rows.Count - 1
-                            swHojyoCd = Format(CInt(NCK(gBusinessDateTbl.Rows(I).Item("MKAMOKU_CD").ToString(), "0")), "0000")
+                        For I = 0 To tbHojyo.Rows.Count - 1
+                            swHojyoCd = Format(CInt(NCK(tbHojyo.Rows(I).Item("MKAMOKU_CD").ToString(), "0")), "0000")
                             ' lwZangaku1 is overwritten for each sub-account. That is why the
                             ' parent's figures were added to the accumulators first.
                             retCode = fnkei(TaisyouNen, TaisyouIndex, workSyuuryouBi, workdate3, swHojyoCd, lwZangaku1, 0)
@@ -358,7 +358,7 @@ Public Class frmJ800
                                 Return -1
                             End If
 
-                            retCode = fnInsertData(cn, tran, serialNo, lwZangaku1, NCK(gBusinessDateTbl.Rows(I).Item("MKAMOKU_CD").ToString(), ""), NCK(gBusinessDateTbl.Rows(I).Item("KAMOKU_NAME").ToString(), ""), 2)
+                            retCode = fnInsertData(cn, tran, serialNo, lwZangaku1, NCK(tbHojyo.Rows(I).Item("MKAMOKU_CD").ToString(), ""), NCK(tbHojyo.Rows(I).Item("KAMOKU_NAME").ToString(), ""), 2)
                             If retCode <> 0 Then
                                 If cn1.State = ConnectionState.Open Then
                                     cn1.Close()
