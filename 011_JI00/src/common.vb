@@ -57,16 +57,13 @@ ErrorHandle:
 
         On Error GoTo ErrorHandle
 
-        Dim wk_dat As String
-        wk_dat = dat
-
         ' Empty or whitespace-only input yields unquoted SQL NULL.
-        If "'" & Trim(wk_dat) & "'" = "''" Then
+        If "'" & Trim(dat) & "'" = "''" Then
             Return "NULL"
         End If
 
         ' Trims, then doubles embedded quotes, so " it's " becomes 'it''s'.
-        Return "'" & Replace(Trim(wk_dat), "'", "''") & "'"
+        Return "'" & Replace(Trim(dat), "'", "''") & "'"
 ErrorHandle:
         Return "NULL"
     End Function
