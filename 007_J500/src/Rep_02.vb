@@ -75,9 +75,9 @@ Public Class Rep_02
         ' A left margin of 0.4479 in plus a print width of 7.7604 in gives 8.2083 in. A4 is about
         ' 8.27 in wide, which is why the right margin is zero.
         Me.PageSettings.Margins.Left = 0.44791666F '1.137cm
-        Me.PageSettings.Margins.Right = CDec(0.00)
-        Me.PageSettings.Margins.Top = CDec(0.5)
-        Me.PageSettings.Margins.Bottom = CDec(0.5)
+        Me.PageSettings.Margins.Right = 0.00
+        Me.PageSettings.Margins.Top = 0.5
+        Me.PageSettings.Margins.Bottom = 0.5
 
 
         ' The report starts a new group each time the group field changes, so sylal_No order must
