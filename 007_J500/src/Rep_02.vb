@@ -49,8 +49,6 @@ Public Class Rep_02
 
         Dim strSQL As String
 
-        Dim InsuCnt As Integer
-
         'カウンタの初期化
         lpcnt = 1
 
