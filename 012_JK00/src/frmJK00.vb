@@ -380,7 +380,7 @@ Public Class frmJK00
         Dim dbTuki As Integer
         Dim dbHi As Integer
 
-        Dim dtKamokuCd As String
+        Dim swkimatu As String
 
 
         '作成年号
@@ -430,7 +430,7 @@ Public Class frmJK00
         swkisyu = spubYear & Format(objKaiinn.Kisyunbi, "0000")
         '対象年期末年月の構成
 
-        dtKamokuCd = fnApp_KaikeiLastDate(spubYear)
+        swkimatu = fnApp_KaikeiLastDate(spubYear)
 
         '対象年月月
         dbTuki = Microsoft.VisualBasic.Left(Format(objKaiinn.Kisyunbi, "0000"), 2)
@@ -474,7 +474,7 @@ Public Class frmJK00
                     If kycn.State = ConnectionState.Open Then kycn.Close()
 
                     kycn.Open()
-                    li_Ret = fnDataSelectFudosanKamoku(kycn, dr, swkamoku, AitesakiCD, swkisyu, dtKamokuCd)
+                    li_Ret = fnDataSelectFudosanKamoku(kycn, dr, swkamoku, AitesakiCD, swkisyu, swkimatu)
                     If li_Ret = -1 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
@@ -527,7 +527,7 @@ Public Class frmJK00
 
                 kycn.Open()
 
-                li_Ret = fnDataSelectTukibetu(kycn, dr, swkamoku, swkisyu, dtKamokuCd)
+                li_Ret = fnDataSelectTukibetu(kycn, dr, swkamoku, swkisyu, swkimatu)
                 If li_Ret = -1 Then
                     If kycn.State = ConnectionState.Open Then kycn.Close()
                     Return -1
@@ -626,7 +626,7 @@ Public Class frmJK00
                     kycn.Open()
 
 
-                    li_Ret = fnDataSelectFudosanKamoku(kycn, dr, swkamoku, AitesakiCD, swkisyu, dtKamokuCd)
+                    li_Ret = fnDataSelectFudosanKamoku(kycn, dr, swkamoku, AitesakiCD, swkisyu, swkimatu)
                     If li_Ret = -1 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
