@@ -403,8 +403,8 @@ Public Class frmJK00
 
         Dim curFudosan As Decimal
 
-        Dim zenki_Syakkan As Decimal
         Dim zenki_Kari As Decimal
+        Dim zenki_Kasi As Decimal
         Dim toki_Kari As Decimal
         Dim toki_Kasi As Decimal
 
@@ -582,21 +582,21 @@ Public Class frmJK00
 
                     ' tintai_db and reikin_db are the sixth output minus the fifth, for accounts
                     ' 55 and 56.
-                    li_Ret = fnAPP_ZenKei3("55", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
+                    li_Ret = fnAPP_ZenKei3("55", spubYear, 12, AitesakiCD, zenki_Kari, zenki_Kasi, 0, 1)
                     If li_Ret <> 0 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
                     End If
-                    tintai_db = zenki_Kari - zenki_Syakkan
+                    tintai_db = zenki_Kasi - zenki_Kari
 
-                    li_Ret = fnAPP_ZenKei3("56", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
+                    li_Ret = fnAPP_ZenKei3("56", spubYear, 12, AitesakiCD, zenki_Kari, zenki_Kasi, 0, 1)
                     If li_Ret <> 0 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
                     End If
-                    reikin_db = zenki_Kari - zenki_Syakkan
+                    reikin_db = zenki_Kasi - zenki_Kari
 
-                    li_Ret = fnAPP_ZenKei3("35", spubYear, 12, AitesakiCD, zenki_Syakkan, zenki_Kari, 0, 1)
+                    li_Ret = fnAPP_ZenKei3("35", spubYear, 12, AitesakiCD, zenki_Kari, zenki_Kasi, 0, 1)
                     If li_Ret <> 0 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
@@ -614,11 +614,11 @@ Public Class frmJK00
                         ' Both fnAPP_ZenKei3 calls fill the same two output positions: the sixth
                         ' argument is added and the fifth subtracted. For the next year, the prior
                         ' year's movement is added on top. Example: KAMOKU_KISYUZAN 100000,
-                        ' zenki_Kari 30000 and zenki_Syakkan 10000 give 120000; toki_Kasi 5000 and
+                        ' zenki_Kasi 30000 and zenki_Kari 10000 give 120000; toki_Kasi 5000 and
                         ' toki_Kari 2000 then raise it to 123000.
-                        hosyou_db = CDec(NCK(dt.Rows(cmn).Item("KAMOKU_KISYUZAN").ToString, "0")) + zenki_Kari + toki_Kasi - zenki_Syakkan - toki_Kari
+                        hosyou_db = CDec(NCK(dt.Rows(cmn).Item("KAMOKU_KISYUZAN").ToString, "0")) + zenki_Kasi + toki_Kasi - zenki_Kari - toki_Kari
                     Else
-                        hosyou_db = CDec(NCK(dt.Rows(cmn).Item("KAMOKU_KISYUZAN").ToString, "0")) + zenki_Kari - zenki_Syakkan
+                        hosyou_db = CDec(NCK(dt.Rows(cmn).Item("KAMOKU_KISYUZAN").ToString, "0")) + zenki_Kasi - zenki_Kari
                     End If
 
                     'データベースへ接続
