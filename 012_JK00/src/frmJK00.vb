@@ -411,7 +411,7 @@ Public Class frmJK00
         Dim soukei_tintai_kei As Decimal
         Dim soukei_reikin_kei As Decimal
         Dim soukei_hosyou_kei As Decimal
-        Dim tinin As String
+        Dim AiteKamokuName As String
         Dim kycn As New OleDbConnection
 
         'データベースへ接続
@@ -488,28 +488,28 @@ Public Class frmJK00
 
                     Do While dr.Read
 
-                        tinin = ""
+                        AiteKamokuName = ""
 
                         ' A credit on account 55, 56 or 35 counts as a positive amount, with the
                         ' debit account's name as counterpart. A debit counts as negative, with
                         ' the credit account's name. If neither side matches, curFudosan keeps its
-                        ' last value and tinin stays empty.
+                        ' last value and AiteKamokuName stays empty.
                         If dr.Item("KASI_KAMOKU_CD").ToString = "55" Or
                             dr.Item("KASI_KAMOKU_CD").ToString = "56" Or
                             dr.Item("KASI_KAMOKU_CD").ToString = "35" Then
                             curFudosan = NCK(dr.Item("DENPYO_KINGAKU").ToString, "0")
 
-                            tinin = NCK(dr.Item("KAMOKU_NAMEA").ToString, "")
+                            AiteKamokuName = NCK(dr.Item("KAMOKU_NAMEA").ToString, "")
 
                         ElseIf dr.Item("KARI_KAMOKU_CD").ToString = "55" Or
                             dr.Item("KARI_KAMOKU_CD").ToString = "56" Or
                             dr.Item("KARI_KAMOKU_CD").ToString = "35" Then
                             curFudosan = 0 - CDec(NCK(dr.Item("DENPYO_KINGAKU").ToString, "0"))
 
-                            tinin = NCK(dr.Item("KAMOKU_NAMEB").ToString, "")
+                            AiteKamokuName = NCK(dr.Item("KAMOKU_NAMEB").ToString, "")
                         End If
 
-                        li_Ret = fnIns09(cn, tran, wlr, dr, curFudosan, tinin, swnengou, 1)
+                        li_Ret = fnIns09(cn, tran, wlr, dr, curFudosan, AiteKamokuName, swnengou, 1)
                         If li_Ret <> 0 Then
                             If kycn.State = ConnectionState.Open Then kycn.Close()
                             Return -1
@@ -535,7 +535,7 @@ Public Class frmJK00
 
                 Do While dr.Read
 
-                    tinin = ""
+                    AiteKamokuName = ""
 
                     ' Same sign rule as the tenant layout. curFudosan is not reset before this
                     ' loop, so a value carried over can come from the previous sub-account.
@@ -544,16 +544,16 @@ Public Class frmJK00
                         dr.Item("KASI_KAMOKU_CD").ToString = "35" Then
                         curFudosan = NCK(dr.Item("DENPYO_KINGAKU").ToString, "0")
 
-                        tinin = NCK(dr.Item("KAMOKU_NAMEA").ToString, "")
+                        AiteKamokuName = NCK(dr.Item("KAMOKU_NAMEA").ToString, "")
                     ElseIf dr.Item("KARI_KAMOKU_CD").ToString = "55" Or
                         dr.Item("KARI_KAMOKU_CD").ToString = "56" Or
                         dr.Item("KARI_KAMOKU_CD").ToString = "35" Then
                         curFudosan = 0 - CDec(NCK(dr.Item("DENPYO_KINGAKU").ToString, "0"))
 
-                        tinin = NCK(dr.Item("KAMOKU_NAMEB").ToString, "")
+                        AiteKamokuName = NCK(dr.Item("KAMOKU_NAMEB").ToString, "")
                     End If
 
-                    li_Ret = fnIns09(cn, tran, wlr, dr, curFudosan, tinin, swnengou, 1)
+                    li_Ret = fnIns09(cn, tran, wlr, dr, curFudosan, AiteKamokuName, swnengou, 1)
                     If li_Ret <> 0 Then
                         If kycn.State = ConnectionState.Open Then kycn.Close()
                         Return -1
