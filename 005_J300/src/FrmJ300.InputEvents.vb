@@ -2,7 +2,6 @@ Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win
-Imports FarPoint.Win.Spread.ColumnHeaderSpanModel
 Imports FarPoint.Win.Spread.Column
 Imports FarPoint.Win.Spread.Row
 Imports FarPoint.Win.SuperEdit
