@@ -104,8 +104,7 @@ Partial Public Class FrmJ300
                 Dim tKamoku As String = ""
                 iRetCheckSyuusi = KamokuCheck.fnchkBothSyuusi(commonApp.objKaiinn.KaiinnNo, commonApp.objKaiinn.KaiinnSno, objFurikae.借方4桁コード, objFurikae.貸方4桁コード, tKamoku)
                 If iRetCheckSyuusi = -1 Then
-                    Dim iRetCdln As Integer
-                    iRetCdln = MessageBox.Show(Err.Description)
+                    MessageBox.Show(Err.Description)
 
                 ElseIf iRetCheckSyuusi = 2 Then
                     ' A result of 2 leaves column 8 as it is.
