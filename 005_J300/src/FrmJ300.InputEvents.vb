@@ -257,7 +257,7 @@ conti:
             End If
 
             If IsDate(sDenpyouTukihi) Then
-                ' Characters 6 to 5 of yyyy/MM/dd give MM/dd. For example, "4/5" ends up as
+                ' Five characters from the sixth of yyyy/MM/dd give MM/dd. For example, "4/5" ends up as
                 ' "04/05".
                 txtDenpyouTukihi.Text = Mid(Format(CDate(sDenpyouTukihi), "yyyy/MM/dd"), 6, 5)
             End If
