@@ -487,7 +487,7 @@ loop_fnCheckFurikae:
         Dim aa_kingaku As Decimal
         Dim kensuu As Long
 
-        Dim sname As String
+        Dim sAiteCode As String
 
 
         Dim sheetView As FarPoint.Win.Spread.SheetView
@@ -511,16 +511,16 @@ loop_fnCheckFurikae:
                     ' The sub-code is appended only when it is not "00". For example, "55" with
                     ' "02" gives "5502", and "55" with "00" gives "55".
                     If aite_hojyo <> "00" Then
-                        sname = aite_code + aite_hojyo
+                        sAiteCode = aite_code + aite_hojyo
                     Else
-                        sname = aite_code
+                        sAiteCode = aite_code
                     End If
                     ' "98" is the placeholder written by fnCheckFurikaeRow2 for a missing account,
                     ' so it is shown blank.
-                    If sname = "98" Then
-                        sname = ""
+                    If sAiteCode = "98" Then
+                        sAiteCode = ""
                     End If
-                    sheetView.Cells(iRow, 2).Value = sname
+                    sheetView.Cells(iRow, 2).Value = sAiteCode
                     sheetView.Cells(iRow, 3).Value = aite_kamokuname
                     sheetView.Cells(iRow, 2, iRow, 2).Locked = True
                     aa_kingaku = common.NCK(sheetView.Cells(iRow, 1).Value, "0")
